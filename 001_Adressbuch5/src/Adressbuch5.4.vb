@@ -465,6 +465,10 @@ Partial Public Class Adressbuch5
         DataGridView1.ColumnHeadersDefaultCellStyle.BackColor = hintergrund
     End Function
 
+    Private fromIndex As Integer
+    Private dragIndex As Integer
+    Private dragRect As Rectangle
+
     Private Sub DataGridView1_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles DataGridView1.DragDrop
         On Error Resume Next
         Dim clientPoint As Point =

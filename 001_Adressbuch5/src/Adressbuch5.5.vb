@@ -165,7 +165,7 @@ On Error Resume Next
 
     'Die benötigte Variablen =========================================================================================================
     Private Sub UpdatePrüfenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UpdatePrüfenToolStripMenuItem.Click
-        Dim Url As String = "https://mellezo.example/Adressbuch/Version.txt"
+        Dim Url As String = My.Settings.UpdateUrl
         ' This returns at once. The answer is handled in WC_DownloadStringCompleted.
         WC.DownloadStringAsync(New Uri(Url))
 

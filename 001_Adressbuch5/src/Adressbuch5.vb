@@ -228,7 +228,7 @@ Partial Public Class Adressbuch5
             EnglischToolStripMenuItem_Click(sender, e)
             Me.Text = "Adressbook 5"
             RibbonCheckBox2.Checked = True
-            langu = "en"
+            langu = "englisch"
 
         Else
             langu = "de"
