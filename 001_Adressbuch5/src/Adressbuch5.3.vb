@@ -16,7 +16,6 @@ Partial Public Class Adressbuch5
             If MyOpenFileDialog.ShowDialog = DialogResult.OK Then
                 If System.IO.File.Exists(MyOpenFileDialog.FileName) = True Then
                     Dim MyText As System.IO.StreamReader
-                    MyText = New System.IO.StreamReader(MyOpenFileDialog.FileName)
                     Dim FileName As String = MyOpenFileDialog.FileName
                     Dim sAbsolutePath As String
                     sAbsolutePath = Path.GetFullPath(MyOpenFileDialog.FileName)

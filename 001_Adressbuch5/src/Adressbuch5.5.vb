@@ -26,7 +26,6 @@ On Error Resume Next
         ' and the program starts with a new, empty address book.
         dateiname = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Mellezo\Adressbuch", "Dateiname", Nothing)
         If File.Exists(dateiname) Then
-            Dim dateiNr As New StreamReader(dateiname)
             Dim dateipfad As String
             dateipfad = dateiname
 

@@ -526,6 +526,7 @@ Partial Class Adressbuch5
         '
         'ToolStripDropDownButton1
         '
+        Me.ToolStripDropDownButton1.AutoToolTip = False
         Me.ToolStripDropDownButton1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         Me.ToolStripDropDownButton1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NeuToolStripMenuItem, Me.ÖffnenToolStripMenuItem, Me.SpeichernToolStripMenuItem, Me.SpeichernUnterToolStripMenuItem, Me.SeitenansichtToolStripMenuItem, Me.DruckenToolStripMenuItem, Me.ImportToolStripMenuItem, Me.ExportToolStripMenuItem, Me.BeendenToolStripMenuItem1})
         Me.ToolStripDropDownButton1.Name = "ToolStripDropDownButton1"
@@ -590,6 +591,7 @@ Partial Class Adressbuch5
         '
         'ToolStripDropDownButton2
         '
+        Me.ToolStripDropDownButton2.AutoToolTip = False
         Me.ToolStripDropDownButton2.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         Me.ToolStripDropDownButton2.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.neueadresse, Me.adresseändern, Me.adresselöschen, Me.NeueAdresseToolStripMenuItem1, Me.ÄndernToolStripMenuItem, Me.LöschenToolStripMenuItem, Me.SortierenToolStripMenuItem})
         Me.ToolStripDropDownButton2.Name = "ToolStripDropDownButton2"
@@ -644,6 +646,7 @@ Partial Class Adressbuch5
         '
         'ToolStripDropDownButton3
         '
+        Me.ToolStripDropDownButton3.AutoToolTip = False
         Me.ToolStripDropDownButton3.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         Me.ToolStripDropDownButton3.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SchriftartToolStripMenuItem, Me.SchriftfarbeToolStripMenuItem, Me.HintergrunfarbeToolStripMenuItem, Me.ÜberschriftenumbenennenToolStripMenuItem, Me.SpalteLöschenToolStripMenuItem, Me.StandardeinstellungToolStripMenuItem1})
         Me.ToolStripDropDownButton3.Name = "ToolStripDropDownButton3"
@@ -682,6 +685,7 @@ Partial Class Adressbuch5
         '
         'ToolStripDropDownButton4
         '
+        Me.ToolStripDropDownButton4.AutoToolTip = False
         Me.ToolStripDropDownButton4.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         Me.ToolStripDropDownButton4.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ErinnerungToolStripMenuItem, Me.SpracheToolStripMenuItem, Me.UpdatePrüfenToolStripMenuItem})
         Me.ToolStripDropDownButton4.Name = "ToolStripDropDownButton4"
@@ -716,6 +720,7 @@ Partial Class Adressbuch5
         '
         'ToolStripDropDownButton5
         '
+        Me.ToolStripDropDownButton5.AutoToolTip = False
         Me.ToolStripDropDownButton5.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         Me.ToolStripDropDownButton5.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.HilfeToolStripMenuItem, Me.InfoToolStripMenuItem, Me.DonationToolStripMenuItem})
         Me.ToolStripDropDownButton5.Name = "ToolStripDropDownButton5"
@@ -740,6 +745,7 @@ Partial Class Adressbuch5
         'ToolStrip2
         '
         Me.ToolStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NeuToolStripButton, Me.ÖffnenToolStripButton, Me.SpeichernToolStripButton, Me.ToolStripButton14, Me.ToolStripSeparator1, Me.DruckenToolStripButton, Me.ToolStripButton5, Me.ToolStripSeparator2, Me.ToolStripButton6, Me.ToolStripButton7, Me.ToolStripButton8, Me.ToolStripSeparator3, Me.ToolStripButton12, Me.ToolStripButton13, Me.ToolStripSeparator4, Me.ToolStripButton9, Me.ToolStripComboBox1, Me.ToolStripComboBox2, Me.ToolStripSeparator5, Me.ToolStripButton10, Me.ToolStripButton11})
+        Me.ToolStrip2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
         Me.ToolStrip2.Location = New System.Drawing.Point(0, 175)
         Me.ToolStrip2.Name = "ToolStrip2"
         Me.ToolStrip2.Size = New System.Drawing.Size(1184, 25)
@@ -1068,8 +1074,6 @@ Partial Class Adressbuch5
         '
         'Adressbuch5
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1184, 661)
         Me.Controls.Add(Me.ProgressBar1)
         Me.Controls.Add(Me.ListBox1)

@@ -4,6 +4,8 @@ Imports System.Threading
 Imports System.Windows.Forms
 Imports Microsoft.Win32
 
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ' Runs the program's own code on one UI thread, as the program does, and answers the modal
 ' dialogs it opens in the order the test queues the answers.
 Friend Module Ui
@@ -120,6 +122,14 @@ Friend Module Ui
     ''' <summary>Clicks the dialog's button whose caption is one of the given texts.</summary>
     Function Drücke(ParamArray texte As String()) As Action(Of Form)
         Return Sub(f) Alle(Of Button)(f).First(Function(b) texte.Contains(b.Text.Replace("&", ""))).PerformClick()
+    End Function
+
+    ''' <summary>Names the file in a file dialog and confirms it.</summary>
+    Function Datei(pfad As String) As Action(Of Form)
+        Return Sub(f)
+                   Alle(Of ComboBox)(f).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = pfad
+                   Drücke("Open", "Save")(f)
+               End Sub
     End Function
 
     ''' <summary>Types the answer into the dialog's first text box and confirms it.</summary>
