@@ -123,6 +123,7 @@ Partial Public Class Adressbuch5
 
     Private Sub DruckenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DruckenToolStripMenuItem.Click
         On Error Resume Next
+        PrintDocument1.PrintController = New Drawing.Printing.StandardPrintController
         If PrintDialog1.ShowDialog = System.Windows.Forms.DialogResult.OK Then
 
             With PrintDocument1
@@ -157,6 +158,7 @@ Partial Public Class Adressbuch5
         End If
         ' As when printing, an empty answer ends here before the preview dialog opens.
         If Me.format = "" Then Exit Sub
+        PrintDocument1.PrintController = New Drawing.Printing.StandardPrintController
         PrintPreviewDialog1.Document = PrintDocument1
         PrintPreviewDialog1.ShowDialog()
     End Sub

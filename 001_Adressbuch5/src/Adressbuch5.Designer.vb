@@ -4,7 +4,7 @@ Partial Class Adressbuch5
 
 
 #Region "Windows - Vom Designer generierter Code "
-    'Wird vom Windows Form-Designer benötigt.
+    'Hinweis: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.
     'Das Bearbeiten ist mit dem Windows Form-Designer möglich.  
     'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
     <System.Diagnostics.DebuggerStepThrough()> _
@@ -197,17 +197,17 @@ Partial Class Adressbuch5
         Me.Panel1.Controls.Add(Me.Label2)
         Me.Panel1.Controls.Add(Me.Label1)
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Top
-        Me.Panel1.Location = New System.Drawing.Point(0, 241)
+        Me.Panel1.Location = New System.Drawing.Point(0, 200)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(1184, 40)
         Me.Panel1.TabIndex = 4
         '
         'Label1
         '
+        Me.Label1.AutoSize = True
         Me.Label1.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold)
         Me.Label1.ForeColor = System.Drawing.Color.Navy
-        Me.Label1.AutoSize = True
         Me.Label1.Location = New System.Drawing.Point(12, 7)
         Me.Label1.Name = "Label1"
         Me.Label1.TabIndex = 0
@@ -228,13 +228,12 @@ Partial Class Adressbuch5
         Me.Label3.Location = New System.Drawing.Point(1110, 14)
         Me.Label3.Name = "Label3"
         Me.Label3.TabIndex = 2
-        Me.Label3.Text = ""
         '
         'Label4
         '
         Me.Label4.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Label4.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Label4.AutoSize = True
+        Me.Label4.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Label4.Location = New System.Drawing.Point(1040, 14)
         Me.Label4.Name = "Label4"
         Me.Label4.TabIndex = 3
@@ -745,7 +744,6 @@ Partial Class Adressbuch5
         'ToolStrip2
         '
         Me.ToolStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NeuToolStripButton, Me.ÖffnenToolStripButton, Me.SpeichernToolStripButton, Me.ToolStripButton14, Me.ToolStripSeparator1, Me.DruckenToolStripButton, Me.ToolStripButton5, Me.ToolStripSeparator2, Me.ToolStripButton6, Me.ToolStripButton7, Me.ToolStripButton8, Me.ToolStripSeparator3, Me.ToolStripButton12, Me.ToolStripButton13, Me.ToolStripSeparator4, Me.ToolStripButton9, Me.ToolStripComboBox1, Me.ToolStripComboBox2, Me.ToolStripSeparator5, Me.ToolStripButton10, Me.ToolStripButton11})
-        Me.ToolStrip2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
         Me.ToolStrip2.Location = New System.Drawing.Point(0, 175)
         Me.ToolStrip2.Name = "ToolStrip2"
         Me.ToolStrip2.Size = New System.Drawing.Size(1184, 25)
@@ -755,6 +753,7 @@ Partial Class Adressbuch5
         'NeuToolStripButton
         '
         Me.NeuToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.NeuToolStripButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
         Me.NeuToolStripButton.Name = "NeuToolStripButton"
         Me.NeuToolStripButton.Text = "Neu"
         Me.NeuToolStripButton.ToolTipText = "Neu"
@@ -762,6 +761,7 @@ Partial Class Adressbuch5
         'ÖffnenToolStripButton
         '
         Me.ÖffnenToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ÖffnenToolStripButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
         Me.ÖffnenToolStripButton.Name = "ÖffnenToolStripButton"
         Me.ÖffnenToolStripButton.Text = "Öffnen"
         Me.ÖffnenToolStripButton.ToolTipText = "Öffnen"
@@ -769,6 +769,7 @@ Partial Class Adressbuch5
         'SpeichernToolStripButton
         '
         Me.SpeichernToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.SpeichernToolStripButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
         Me.SpeichernToolStripButton.Name = "SpeichernToolStripButton"
         Me.SpeichernToolStripButton.Text = "Speichern"
         Me.SpeichernToolStripButton.ToolTipText = "Speichern"
@@ -776,6 +777,7 @@ Partial Class Adressbuch5
         'ToolStripButton14
         '
         Me.ToolStripButton14.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ToolStripButton14.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
         Me.ToolStripButton14.Name = "ToolStripButton14"
         Me.ToolStripButton14.Text = "Speichern unter"
         Me.ToolStripButton14.ToolTipText = "Speichern unter"
@@ -787,6 +789,7 @@ Partial Class Adressbuch5
         'DruckenToolStripButton
         '
         Me.DruckenToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.DruckenToolStripButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
         Me.DruckenToolStripButton.Name = "DruckenToolStripButton"
         Me.DruckenToolStripButton.Text = "Drucken"
         Me.DruckenToolStripButton.ToolTipText = "Drucken"
@@ -794,6 +797,7 @@ Partial Class Adressbuch5
         'ToolStripButton5
         '
         Me.ToolStripButton5.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ToolStripButton5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
         Me.ToolStripButton5.Name = "ToolStripButton5"
         Me.ToolStripButton5.Text = "Druckvorschau"
         Me.ToolStripButton5.ToolTipText = "Druckvorschau"
@@ -805,6 +809,7 @@ Partial Class Adressbuch5
         'ToolStripButton6
         '
         Me.ToolStripButton6.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ToolStripButton6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
         Me.ToolStripButton6.Name = "ToolStripButton6"
         Me.ToolStripButton6.Text = "Neue Adresse"
         Me.ToolStripButton6.ToolTipText = "Neue Adresse"
@@ -812,6 +817,7 @@ Partial Class Adressbuch5
         'ToolStripButton7
         '
         Me.ToolStripButton7.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ToolStripButton7.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
         Me.ToolStripButton7.Name = "ToolStripButton7"
         Me.ToolStripButton7.Text = "Ändern"
         Me.ToolStripButton7.ToolTipText = "Ändern"
@@ -819,6 +825,7 @@ Partial Class Adressbuch5
         'ToolStripButton8
         '
         Me.ToolStripButton8.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ToolStripButton8.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
         Me.ToolStripButton8.Name = "ToolStripButton8"
         Me.ToolStripButton8.Text = "Löschen"
         Me.ToolStripButton8.ToolTipText = "Löschen"
@@ -830,6 +837,7 @@ Partial Class Adressbuch5
         'ToolStripButton12
         '
         Me.ToolStripButton12.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ToolStripButton12.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
         Me.ToolStripButton12.Name = "ToolStripButton12"
         Me.ToolStripButton12.Text = "Nach oben"
         Me.ToolStripButton12.ToolTipText = "Nach oben"
@@ -837,6 +845,7 @@ Partial Class Adressbuch5
         'ToolStripButton13
         '
         Me.ToolStripButton13.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ToolStripButton13.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
         Me.ToolStripButton13.Name = "ToolStripButton13"
         Me.ToolStripButton13.Text = "Nach unten"
         Me.ToolStripButton13.ToolTipText = "Nach unten"
@@ -848,20 +857,23 @@ Partial Class Adressbuch5
         'ToolStripButton9
         '
         Me.ToolStripButton9.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ToolStripButton9.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
         Me.ToolStripButton9.Name = "ToolStripButton9"
         Me.ToolStripButton9.Text = "Schriftart"
         Me.ToolStripButton9.ToolTipText = "Schriftart"
         '
         'ToolStripComboBox1
         '
+        Me.ToolStripComboBox1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
         Me.ToolStripComboBox1.Name = "ToolStripComboBox1"
-        Me.ToolStripComboBox1.Size = New System.Drawing.Size(160, 25)
+        Me.ToolStripComboBox1.Size = New System.Drawing.Size(120, 25)
         Me.ToolStripComboBox1.ToolTipText = "Schriftart"
         '
         'ToolStripComboBox2
         '
+        Me.ToolStripComboBox2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
         Me.ToolStripComboBox2.Name = "ToolStripComboBox2"
-        Me.ToolStripComboBox2.Size = New System.Drawing.Size(50, 25)
+        Me.ToolStripComboBox2.Size = New System.Drawing.Size(45, 25)
         Me.ToolStripComboBox2.ToolTipText = "Schriftgröße"
         '
         'ToolStripSeparator5
@@ -871,6 +883,7 @@ Partial Class Adressbuch5
         'ToolStripButton10
         '
         Me.ToolStripButton10.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ToolStripButton10.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
         Me.ToolStripButton10.Name = "ToolStripButton10"
         Me.ToolStripButton10.Text = "Hilfe"
         Me.ToolStripButton10.ToolTipText = "Hilfe"
@@ -878,6 +891,7 @@ Partial Class Adressbuch5
         'ToolStripButton11
         '
         Me.ToolStripButton11.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ToolStripButton11.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
         Me.ToolStripButton11.Name = "ToolStripButton11"
         Me.ToolStripButton11.Text = "Beenden"
         Me.ToolStripButton11.ToolTipText = "Beenden"
@@ -1012,24 +1026,20 @@ Partial Class Adressbuch5
         Me.ToolStripStatusLabel1.Name = "ToolStripStatusLabel1"
         Me.ToolStripStatusLabel1.Spring = True
         Me.ToolStripStatusLabel1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.ToolStripStatusLabel1.Text = ""
         '
         'ToolStripStatusLabel2
         '
         Me.ToolStripStatusLabel2.Name = "ToolStripStatusLabel2"
         Me.ToolStripStatusLabel2.Spring = True
         Me.ToolStripStatusLabel2.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.ToolStripStatusLabel2.Text = ""
         '
         'ToolStripStatusLabel3
         '
         Me.ToolStripStatusLabel3.Name = "ToolStripStatusLabel3"
-        Me.ToolStripStatusLabel3.Text = ""
         '
         'ToolStripStatusLabel4
         '
         Me.ToolStripStatusLabel4.Name = "ToolStripStatusLabel4"
-        Me.ToolStripStatusLabel4.Text = ""
         '
         'ToolStripStatusLabel5
         '

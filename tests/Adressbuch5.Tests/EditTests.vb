@@ -1,5 +1,4 @@
 Imports System.Drawing
-Imports System.Reflection
 Imports System.Windows.Forms
 
 ' Jobs 8-13: delete, move, font, colours, rename and hide columns.
@@ -33,10 +32,6 @@ Public Class EditTests
                End Sub)
     End Sub
 
-    Private Shared Sub Maus(g As DataGridView, name As String, e As EventArgs)
-        g.GetType().GetMethod("On" & name, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(g, {e})
-    End Sub
-
     <Fact>
     Public Sub MoveUpDownAndDragARow()
         Ui.Run(Sub()
@@ -47,15 +42,17 @@ Public Class EditTests
                    Assert.Equal("Bert,Anna,Cora", Namen(f))
                    f.NachUntenToolStripMenuItem.PerformClick()
                    Assert.Equal("Anna,Bert,Cora", Namen(f))
-                   Assert.Equal(2, g.CurrentRow.Index)
-                   ' The drag itself (MouseMove -> DoDragDrop) is a system loop; the press,
-                   ' hover and drop are raised as the mouse would raise them.
-                   Dim von = g.GetCellDisplayRectangle(0, 0, False)
-                   Maus(g, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, von.X + 5, von.Y + 5, 0))
+                   Assert.Equal(1, g.CurrentRow.Index)
+                   ' Drag row 1 onto row 3 with the real pointer: press, move, release.
+                   Dim von = g.PointToScreen(g.GetCellDisplayRectangle(0, 0, False).Location + New Size(5, 5))
                    Dim nach = g.PointToScreen(g.GetCellDisplayRectangle(0, 2, False).Location + New Size(5, 5))
-                   Dim ziehen As New DragEventArgs(New DataObject(g.Rows(0)), 1, nach.X, nach.Y, DragDropEffects.Move, DragDropEffects.None)
-                   Maus(g, "DragOver", ziehen)
-                   Maus(g, "DragDrop", ziehen)
+                   Dim maus = Diagnostics.Process.Start("xdotool", String.Format(
+                       "mousemove {0} {1} sleep 0.3 mousedown 1 sleep 0.3 mousemove {0} {2} sleep 0.3 mousemove {0} {3} sleep 0.3 mousemove {4} {3} sleep 0.3 mousemove {5} {3} sleep 0.5 mouseup 1",
+                       von.X, von.Y, von.Y + 10, nach.Y, von.X + 5, von.X + 10))
+                   Do Until maus.HasExited
+                       Ui.Warten(100)
+                   Loop
+                   Ui.Warten()
                    Assert.Equal("Bert,Cora,Anna", Namen(f))
                End Sub)
     End Sub
@@ -87,7 +84,8 @@ Public Class EditTests
                    Ui.Antworten(Ui.Drücke("OK"))
                    f.SchriftfarbeToolStripMenuItem.PerformClick()
                    Assert.Equal(Color.Red.ToArgb(), f.DataGridView1.ForeColor.ToArgb())
-                   f.ColorDialog1.Color = Color.Blue
+                   ' Mono shows the same dialog form again, which the harness answers only once.
+                   f.ColorDialog1 = New ColorDialog With {.Color = Color.Blue}
                    Ui.Antworten(Ui.Drücke("OK"))
                    f.HintergrunfarbeToolStripMenuItem.PerformClick()
                    Assert.Equal(Color.Blue.ToArgb(), f.DataGridView1.ColumnHeadersDefaultCellStyle.BackColor.ToArgb())

@@ -87,6 +87,7 @@ Friend Module Ui
     End Sub
 
     Private Sub Wächter_Tick(sender As Object, e As EventArgs) Handles Wächter.Tick
+        beantwortet.RemoveWhere(Function(x) Not x.Visible)
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             If f.Modal AndAlso f.Visible AndAlso Not beantwortet.Contains(f) Then
                 beantwortet.Add(f)

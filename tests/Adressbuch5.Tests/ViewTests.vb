@@ -1,0 +1,146 @@
+Imports System.Drawing
+Imports System.Reflection
+Imports System.Windows.Forms
+
+' Jobs 14, 15, 26, 27, 28 and 30: default settings, birthday reminder, sound, quick access
+' toolbar, exit, status bar and hover.
+Public Class ViewTests
+
+    ''' <summary>Raises a control's event as the mouse does, e.g. Löse(f.Label4, "Click").</summary>
+    Private Shared Sub Löse(c As Control, was As String)
+        GetType(Control).GetMethod("On" & was, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Function NeueDatei() As String
+        Return Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".txt")
+    End Function
+
+    <Fact>
+    Public Sub DefaultSettingsShowAllColumnsInTheLanguageInArial12BlackOnWhite()
+        Ui.Run(Sub()
+                   Dim f = Ui.Start(sprache:="englisch")
+                   Dim g = f.DataGridView1
+                   g.Columns(3).Visible = False
+                   f.Column2.HeaderText = "X"
+                   g.ForeColor = Color.Red
+                   g.RowsDefaultCellStyle.BackColor = Color.Beige
+                   g.DefaultCellStyle.Font = New Font("Courier New", 20)
+                   f.StandardeinstellungToolStripMenuItem1.PerformClick()
+                   Assert.True(g.Columns(3).Visible)
+                   Assert.Equal("Street", f.Column2.HeaderText)
+                   Assert.Equal("Arial", f.ToolStripComboBox1.Text)
+                   Assert.Equal(12, g.DefaultCellStyle.Font.SizeInPoints)
+                   Assert.Equal(Color.Black.ToArgb(), g.ForeColor.ToArgb())
+                   Assert.Equal(Color.White.ToArgb(), g.RowsDefaultCellStyle.BackColor.ToArgb())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BirthdayReminderWhenSwitchedOnAndAtTheNextStart()
+        Ui.Run(Sub()
+                   Dim f = Ui.Start()
+                   f.DataGridView1.Rows.Add("Anna", "", "", "", "", Date.Today.AddDays(1).ToShortDateString())
+                   f.DataGridView1.Rows.Add("Bob", "", "", "", "", Date.Today.AddDays(2).ToShortDateString())
+                   f.RibbonButton15.PerformClick()
+                   Assert.Contains(Ui.Dialoge, Function(d) d.Contains("Anna hat morgen Geburtstag!"))
+                   Assert.Contains(Ui.Dialoge, Function(d) d.Contains("Bob hat übermorgen Geburtstag!"))
+                   f.RibbonButton15.PerformClick()
+                   Ui.Dialoge.Clear()
+                   f.ErinnerungToolStripMenuItem.PerformClick()
+                   Assert.Empty(Ui.Dialoge)
+                   f.RibbonButton15.PerformClick()
+                   Ui.Antworten(Ui.Datei(NeueDatei()))
+                   f.RibbonButton30.PerformClick()
+                   f.Dispose()
+                   Ui.Dialoge.Clear()
+                   f = Ui.Öffnen()
+                   Assert.Contains(Ui.Dialoge, Function(d) d.Contains("Anna hat morgen Geburtstag!"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SoundButtonMutesAndIsKeptOverSaveAndRestart()
+        Ui.Run(Sub()
+                   Dim f = Ui.Start()
+                   f.DataGridView1.Rows.Add("Anna")
+                   Dim bild = f.RibbonButton16.Image
+                   f.RibbonButton16.PerformClick()
+                   Assert.True(f.RibbonButton16.Checked)
+                   Assert.NotSame(bild, f.RibbonButton16.Image)
+                   Ui.Antworten(Ui.Datei(NeueDatei()))
+                   f.RibbonButton30.PerformClick()
+                   Assert.Equal("aus", Global.Adressbuch5.My.MySettings.Default.ton)
+                   f.Dispose()
+                   f = Ui.Öffnen()
+                   Assert.True(f.RibbonButton16.Checked)
+                   f.RibbonButton16.PerformClick()
+                   f.RibbonButton30.PerformClick()
+                   Assert.Equal("ein", Global.Adressbuch5.My.MySettings.Default.ton)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub QuickAccessToolbarHidesAndComesBackWithTheDefaults()
+        Ui.Run(Sub()
+                   Dim f = Ui.Start()
+                   f.RibbonButton48.PerformClick()
+                   Assert.False(f.Ribbon1.QuickAcessToolbar.Visible)
+                   f.RibbonButton18.PerformClick()
+                   Assert.True(f.Ribbon1.QuickAcessToolbar.Visible)
+                   f.RibbonButton48.PerformClick()
+                   f.RibbonButton34.PerformClick()
+                   Assert.True(f.Ribbon1.QuickAcessToolbar.Visible)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ExitAsksCancelStaysNoClosesAndKeepsThePlace()
+        Ui.Run(Sub()
+                   Dim f = Ui.Start()
+                   Ui.Antworten(Ui.Drücke("Cancel"))
+                   f.BeendenToolStripMenuItem1.PerformClick()
+                   Assert.Contains(Ui.Dialoge, Function(d) d.Contains("Sollen Ihre Änderungen gespeichert werden?"))
+                   Assert.False(f.IsDisposed)
+                   f.Location = New Point(21, 32)
+                   f.Size = New Size(900, 600)
+                   Ui.Antworten(Ui.Drücke("No"))
+                   f.ToolStripButton11.PerformClick()
+                   Assert.True(f.IsDisposed)
+                   Dim s = Global.Adressbuch5.My.MySettings.Default
+                   s.Reload()
+                   Assert.Equal(New Point(21, 32), s.Fensterposition)
+                   Assert.Equal(900, s.Fensterbreite)
+                   Assert.Equal(600, s.Fensterhöhe)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub StatusBarTimeHoverAndChoices()
+        Ui.Run(Sub()
+                   Dim f = Ui.Start()
+                   f.DataGridView1.Rows.Add("Anna")
+                   f.DataGridView1.Rows.Add("Bob")
+                   f.DataGridView1.CurrentCell = f.DataGridView1(0, 1)
+                   Löse(f.DataGridView1, "Click")
+                   Assert.Equal("Bob", f.ToolStripStatusLabel2.Text)
+                   Ui.Warten(1200)
+                   Assert.InRange(Date.Now.TimeOfDay - Date.Parse(f.Label3.Text).TimeOfDay, TimeSpan.Zero, TimeSpan.FromSeconds(3))
+                   Assert.Equal(f.Label3.Text, f.ToolStripStatusLabel4.Text)
+                   Löse(f.Label1, "MouseHover")
+                   Assert.Equal(Color.DarkBlue, f.Label1.ForeColor)
+                   Assert.True(f.Label1.Font.Italic)
+                   Löse(f.Label2, "MouseHover")
+                   Assert.Equal(Color.CornflowerBlue, f.Label1.ForeColor)
+                   f.Label1.ForeColor = Color.Black
+                   Löse(f.Panel1, "MouseHover")
+                   Assert.Equal(Color.CornflowerBlue, f.Label1.ForeColor)
+                   f.ToolStripComboBox1.SelectedIndex = 0
+                   f.ToolStripComboBox2.SelectedIndex = 3
+                   Ui.Dialoge.Clear()
+                   Löse(f.Label4, "Click")
+                   Assert.Equal(2, Ui.Dialoge.Count)
+                   Assert.Contains("|" & f.ToolStripComboBox1.Text & "|", Ui.Dialoge(0))
+                   Assert.Contains("|14|", Ui.Dialoge(1))
+               End Sub)
+    End Sub
+End Class
