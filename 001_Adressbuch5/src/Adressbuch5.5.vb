@@ -152,7 +152,7 @@ On Error Resume Next
             '-----------------------------------------------------------------------------
             ForeColor = Color.FromArgb(My.MySettings.Default.farbe)
             DataGridView1.ForeColor = ForeColor
-            BackColor = Color.FromArgb(My.MySettings.Default.hintergrund)
+            DataGridView1.ColumnHeadersDefaultCellStyle.BackColor = Color.FromArgb(My.MySettings.Default.hintergrund)
             '-------------------------------------------------------------
             If Not File.Exists(dateiname) Then
                 StandardeinstellungToolStripMenuItem_Click(sender, e)

@@ -21,7 +21,7 @@ Namespace Global.System.Windows.Forms
 
         Public Sub New()
             Dock = DockStyle.Top
-            Height = 150
+            Height = 170
             AddHandler orbButton.Click, Sub() orbMenu.Show(orbButton, 0, orbButton.Height)
             topBar.Controls.Add(orbButton)
             topBar.Controls.Add(QuickAcessToolbar.Bar)

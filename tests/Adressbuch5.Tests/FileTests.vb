@@ -20,6 +20,7 @@ Public Class FileTests
                    Dim f = Ui.Start()
                    Füllen(f)
                    f.Column2.HeaderText = "Adresse"
+                   f.DataGridView1.ColumnHeadersDefaultCellStyle.BackColor = Drawing.Color.Blue
                    Ui.Antworten(Ui.Datei(datei))
                    f.ToolStripButton14.PerformClick()
                    Dim zeilen = File.ReadAllLines(datei)
@@ -31,6 +32,7 @@ Public Class FileTests
                    f = Ui.Öffnen()
                    Assert.Equal(Path.GetFullPath(datei), f.ToolStripStatusLabel1.Text)
                    Assert.Equal("Adresse", f.Column2.HeaderText)
+                   Assert.Equal(Drawing.Color.Blue.ToArgb(), f.DataGridView1.ColumnHeadersDefaultCellStyle.BackColor.ToArgb())
                    Assert.Equal("Cora", f.DataGridView1(0, 2).Value)
                    Assert.Equal("Anzahl Adressen: 3", f.ToolStripStatusLabel5.Text)
                End Sub)

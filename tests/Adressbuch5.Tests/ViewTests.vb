@@ -49,11 +49,16 @@ Public Class ViewTests
                    f.ErinnerungToolStripMenuItem.PerformClick()
                    Assert.Empty(Ui.Dialoge)
                    f.RibbonButton15.PerformClick()
-                   Ui.Antworten(Ui.Datei(NeueDatei()))
+                   Dim datei = NeueDatei()
+                   Ui.Antworten(Ui.Datei(datei))
                    f.RibbonButton30.PerformClick()
                    f.Dispose()
                    Ui.Dialoge.Clear()
                    f = Ui.Öffnen()
+                   Assert.Contains(Ui.Dialoge, Function(d) d.Contains("Anna hat morgen Geburtstag!"))
+                   Ui.Dialoge.Clear()
+                   Ui.Antworten(Ui.Datei(datei))
+                   f.ÖffnenToolStripMenuItem.PerformClick()
                    Assert.Contains(Ui.Dialoge, Function(d) d.Contains("Anna hat morgen Geburtstag!"))
                End Sub)
     End Sub
@@ -112,6 +117,28 @@ Public Class ViewTests
                    Assert.Equal(900, s.Fensterbreite)
                    Assert.Equal(600, s.Fensterhöhe)
                End Sub)
+    End Sub
+
+    ' Yes saves and then runs End, which ends the process: so the built program runs in a child
+    ' process on its own display, and xdotool clicks the quick access "Schließen" and "Yes".
+    <Fact>
+    Public Sub ExitYesSavesAndEndsTheProgram()
+        Dim h = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())).FullName
+        Dim datei = Path.Combine(h, "b.txt")
+        File.WriteAllText(datei, "Name;Straße" & vbCrLf & "Anna;Weg 1" & vbCrLf)
+        Dim reg = Directory.CreateDirectory(Path.Combine(h, ".mono/registry/CurrentUser/software/mellezo/adressbuch")).FullName
+        File.WriteAllText(Path.Combine(reg, "values.xml"), "<values><value name=""Dateiname"" type=""string"">" & datei & "</value></values>")
+        Dim skript = "mono Adressbuch5.exe & p=$!; xdotool search --sync --onlyvisible --name Schlie >/dev/null; sleep 2; " &
+            "xdotool mousemove --window $(xdotool search --onlyvisible --name Schlie) 5 5 click 1; " &
+            "xdotool mousemove --window $(xdotool search --sync --onlyvisible --name '^Yes$') 5 5 click 1; wait $p"
+        Dim start As New ProcessStartInfo("timeout", "60 xvfb-run -a sh -c """ & skript & """") With {
+            .UseShellExecute = False,
+            .WorkingDirectory = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../001_Adressbuch5/src/bin/Debug/net48")}
+        start.EnvironmentVariables("HOME") = h
+        Dim p = Process.Start(start)
+        p.WaitForExit()
+        Assert.Equal(0, p.ExitCode)
+        Assert.Contains("Anna;Weg 1;;;;;;;;;", File.ReadAllText(datei))
     End Sub
 
     <Fact>
