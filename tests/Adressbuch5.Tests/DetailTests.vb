@@ -1,15 +1,10 @@
-Imports System.Reflection
 Imports System.Windows.Forms
 
 ' Jobs 6, 7, 23 and 29: the windows Detail and Dialog1.
 Public Class DetailTests
 
-    Private Shared Sub Klick(c As Control)
-        c.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     Private Shared Function NeuesBild() As String
-        Dim pfad = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".png")
+        Dim pfad = Ui.NeueDatei(".png")
         Call New Drawing.Bitmap(4, 4).Save(pfad, Drawing.Imaging.ImageFormat.Png)
         Return pfad
     End Function
@@ -63,15 +58,15 @@ Public Class DetailTests
                    f.NeueAdresseToolStripMenuItem1.PerformClick()
                    Dim d = Global.Adressbuch5.My.MyProject.Forms.Detail
                    Assert.False(d.MonthCalendar1.Visible)
-                   Klick(d.TextBox5)
+                   Ui.Löse(d.TextBox5, "Click")
                    Assert.True(d.MonthCalendar1.Visible)
                    d.MonthCalendar1.SetDate(New Date(1980, 2, 1))
                    Assert.Equal(New Date(1980, 2, 1).ToShortDateString(), d.TextBox5.Text)
-                   Klick(d)
+                   Ui.Löse(d, "Click")
                    Assert.False(d.MonthCalendar1.Visible)
 
                    Ui.Antworten(Ui.Datei(bild))
-                   Klick(d.PictureBox1)
+                   Ui.Löse(d.PictureBox1, "Click")
                    Assert.Equal(bild, d.TextBox9.Text)
                    Assert.Equal(bild, Global.Adressbuch5.My.MySettings.Default.Bild)
                    d.BildLöschenToolStripMenuItem.PerformClick()

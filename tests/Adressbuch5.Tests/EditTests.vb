@@ -109,7 +109,7 @@ Public Class EditTests
 
     <Fact>
     Public Sub HiddenColumnStaysHiddenAfterSaveAndRestart()
-        Dim datei = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".txt")
+        Dim datei = Ui.NeueDatei(".txt")
         Ui.Run(Sub()
                    Dim f = Drei()
                    f.DataGridView1.CurrentCell = f.DataGridView1(2, 0)

@@ -3,10 +3,6 @@ Imports System.Windows.Forms
 ' Jobs 1-5 and 19-21: the address book files, the two imports and the export.
 Public Class FileTests
 
-    Private Shared Function Neu(endung As String) As String
-        Return Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & endung)
-    End Function
-
     Private Shared Sub Füllen(f As Global.Adressbuch5.Adressbuch5)
         f.DataGridView1.Rows.Add("Anna", "Weg 1", "Berlin", "030", "0171", "01.02.1980", "a@x.de", "www.a.de", "Chefin", "")
         f.DataGridView1.Rows.Add("Bert", "Weg 2", "Bonn")
@@ -15,7 +11,7 @@ Public Class FileTests
 
     <Fact>
     Public Sub SaveAsThenTheNextStartLoadsTheFile()
-        Dim datei = Neu(".txt")
+        Dim datei = Ui.NeueDatei(".txt")
         Ui.Run(Sub()
                    Dim f = Ui.Start()
                    Füllen(f)
@@ -40,7 +36,7 @@ Public Class FileTests
 
     <Fact>
     Public Sub SaveWritesToTheOpenFileWithoutADialog()
-        Dim datei = Neu(".txt")
+        Dim datei = Ui.NeueDatei(".txt")
         File.WriteAllText(datei, "Name;Straße;" & vbCrLf & "Anna;Weg 1;" & vbCrLf)
         Ui.Run(Sub()
                    Dim f = Ui.Start(datei:=datei)
@@ -67,7 +63,7 @@ Public Class FileTests
 
     <Fact>
     Public Sub OpenLoadsTheChosenFile()
-        Dim datei = Neu(".txt")
+        Dim datei = Ui.NeueDatei(".txt")
         File.WriteAllText(datei, "Wer;Wo;" & vbCrLf & "Anna;Weg 1;" & vbCrLf & vbCrLf & "Bert;Weg 2;" & vbCrLf)
         Ui.Run(Sub()
                    Dim f = Ui.Start()
@@ -107,7 +103,7 @@ Public Class FileTests
 
     <Fact>
     Public Sub ImportsAnOutlookCsvFile()
-        Dim datei = Neu(".csv")
+        Dim datei = Ui.NeueDatei(".csv")
         File.WriteAllText(datei, "Anna;Weg 1;Berlin" & vbCrLf & "Bert;Weg 2;Bonn" & vbCrLf)
         Ui.Run(Sub()
                    Dim f = Ui.Start()
@@ -121,7 +117,7 @@ Public Class FileTests
 
     <Fact>
     Public Sub ExportWritesACommaSeparatedFile()
-        Dim datei = Neu(".csv")
+        Dim datei = Ui.NeueDatei(".csv")
         Ui.Run(Sub()
                    Dim f = Ui.Start()
                    Füllen(f)

@@ -4,7 +4,7 @@ Imports Windows_Kontakte
 Public Class KontakteTests
 
     Friend Shared Function Karte(name As String, Optional erstellt As String = "<c:CreationDate>2020-03-04T05:06:07Z</c:CreationDate>") As String
-        Dim pfad = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".contact")
+        Dim pfad = Ui.NeueDatei(".contact")
         File.WriteAllText(pfad,
             "<?xml version=""1.0"" encoding=""UTF-8""?>" & vbCrLf &
             "<c:contact c:Version=""1"" xmlns:c=""http://schemas.microsoft.com/Contact"">" & erstellt & vbCrLf &

@@ -20,7 +20,7 @@ Public Class LanguageTests
 
     <Fact>
     Public Sub StartsInTheLanguageSavedLast()
-        Dim datei = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".txt")
+        Dim datei = Ui.NeueDatei(".txt")
         Ui.Run(Sub()
                    Dim f = Ui.Start()
                    f.DataGridView1.Rows.Add("Anna")

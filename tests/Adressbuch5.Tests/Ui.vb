@@ -71,6 +71,16 @@ Friend Module Ui
         Return fenster
     End Function
 
+    ''' <summary>A new file name in the temporary folder, e.g. NeueDatei(".txt").</summary>
+    Function NeueDatei(endung As String) As String
+        Return Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & endung)
+    End Function
+
+    ''' <summary>Raises a control's event as the mouse does, e.g. Löse(f.Label4, "Click").</summary>
+    Sub Löse(c As Control, was As String)
+        GetType(Control).GetMethod("On" & was, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
     Sub Warten(Optional ms As Integer = 300)
         Dim ende = Date.Now.AddMilliseconds(ms)
         Do While Date.Now < ende

@@ -1,19 +1,9 @@
 Imports System.Drawing
-Imports System.Reflection
 Imports System.Windows.Forms
 
 ' Jobs 14, 15, 26, 27, 28 and 30: default settings, birthday reminder, sound, quick access
 ' toolbar, exit, status bar and hover.
 Public Class ViewTests
-
-    ''' <summary>Raises a control's event as the mouse does, e.g. Löse(f.Label4, "Click").</summary>
-    Private Shared Sub Löse(c As Control, was As String)
-        GetType(Control).GetMethod("On" & was, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
-    Private Shared Function NeueDatei() As String
-        Return Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".txt")
-    End Function
 
     <Fact>
     Public Sub DefaultSettingsShowAllColumnsInTheLanguageInArial12BlackOnWhite()
@@ -49,7 +39,7 @@ Public Class ViewTests
                    f.ErinnerungToolStripMenuItem.PerformClick()
                    Assert.Empty(Ui.Dialoge)
                    f.RibbonButton15.PerformClick()
-                   Dim datei = NeueDatei()
+                   Dim datei = Ui.NeueDatei(".txt")
                    Ui.Antworten(Ui.Datei(datei))
                    f.RibbonButton30.PerformClick()
                    f.Dispose()
@@ -72,7 +62,7 @@ Public Class ViewTests
                    f.RibbonButton16.PerformClick()
                    Assert.True(f.RibbonButton16.Checked)
                    Assert.NotSame(bild, f.RibbonButton16.Image)
-                   Ui.Antworten(Ui.Datei(NeueDatei()))
+                   Ui.Antworten(Ui.Datei(Ui.NeueDatei(".txt")))
                    f.RibbonButton30.PerformClick()
                    Assert.Equal("aus", Global.Adressbuch5.My.MySettings.Default.ton)
                    f.Dispose()
@@ -148,23 +138,23 @@ Public Class ViewTests
                    f.DataGridView1.Rows.Add("Anna")
                    f.DataGridView1.Rows.Add("Bob")
                    f.DataGridView1.CurrentCell = f.DataGridView1(0, 1)
-                   Löse(f.DataGridView1, "Click")
+                   Ui.Löse(f.DataGridView1, "Click")
                    Assert.Equal("Bob", f.ToolStripStatusLabel2.Text)
                    Ui.Warten(1200)
                    Assert.InRange(Date.Now.TimeOfDay - Date.Parse(f.Label3.Text).TimeOfDay, TimeSpan.Zero, TimeSpan.FromSeconds(3))
                    Assert.Equal(f.Label3.Text, f.ToolStripStatusLabel4.Text)
-                   Löse(f.Label1, "MouseHover")
+                   Ui.Löse(f.Label1, "MouseHover")
                    Assert.Equal(Color.DarkBlue, f.Label1.ForeColor)
                    Assert.True(f.Label1.Font.Italic)
-                   Löse(f.Label2, "MouseHover")
+                   Ui.Löse(f.Label2, "MouseHover")
                    Assert.Equal(Color.CornflowerBlue, f.Label1.ForeColor)
                    f.Label1.ForeColor = Color.Black
-                   Löse(f.Panel1, "MouseHover")
+                   Ui.Löse(f.Panel1, "MouseHover")
                    Assert.Equal(Color.CornflowerBlue, f.Label1.ForeColor)
                    f.ToolStripComboBox1.SelectedIndex = 0
                    f.ToolStripComboBox2.SelectedIndex = 3
                    Ui.Dialoge.Clear()
-                   Löse(f.Label4, "Click")
+                   Ui.Löse(f.Label4, "Click")
                    Assert.Equal(2, Ui.Dialoge.Count)
                    Assert.Contains("|" & f.ToolStripComboBox1.Text & "|", Ui.Dialoge(0))
                    Assert.Contains("|14|", Ui.Dialoge(1))
