@@ -236,6 +236,7 @@ Partial Public Class Adressbuch5
                 dt.Rows.Add(dr)
                 'Loop until the file is at the end.
             End While
+            dt.Columns.RemoveAt(9)
             DataGridView1.DataSource = dt
 
             DataGridView1.Columns(0).Width = 175
@@ -248,8 +249,6 @@ Partial Public Class Adressbuch5
             DataGridView1.Columns(7).Width = 120
             DataGridView1.Columns(8).Width = 150
             DataGridView1.Columns(9).Width = 100
-
-            dt.Columns.RemoveAt(9)
 
         End If
 

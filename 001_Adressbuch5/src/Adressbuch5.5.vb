@@ -580,9 +580,9 @@ On Error Resume Next
 
     ''' <summary>
     ''' This fires once for every Rows.Add, so while a file loads the label is rewritten for each
-    ''' line read.
+    ''' line read, and again when rows are removed.
     ''' </summary>
-    Private Sub DataGridView1_RowsAdded(sender As Object, e As DataGridViewRowsAddedEventArgs) Handles DataGridView1.RowsAdded
+    Private Sub DataGridView1_RowsAdded(sender As Object, e As EventArgs) Handles DataGridView1.RowsAdded, DataGridView1.RowsRemoved
         ' Only the exact value "englisch" gives English text. Any other value shows German.
         Select Case langu
             Case "englisch"
@@ -591,6 +591,10 @@ On Error Resume Next
                 ToolStripStatusLabel5.Text = "Anzahl Adressen: " & DataGridView1.RowCount - 1
         End Select
 
+    End Sub
+
+    Private Sub DataGridView1_ForeColorChanged(sender As Object, e As EventArgs) Handles DataGridView1.ForeColorChanged
+        DataGridView1.DefaultCellStyle.ForeColor = DataGridView1.ForeColor
     End Sub
 
 End Class

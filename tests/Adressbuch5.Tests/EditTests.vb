@@ -83,7 +83,8 @@ Public Class EditTests
                    f.ColorDialog1.Color = Color.Red
                    Ui.Antworten(Ui.Drücke("OK"))
                    f.SchriftfarbeToolStripMenuItem.PerformClick()
-                   Assert.Equal(Color.Red.ToArgb(), f.DataGridView1.ForeColor.ToArgb())
+                   f.DataGridView1.Rows.Add("Anna")
+                   Assert.Equal(Color.Red.ToArgb(), f.DataGridView1(0, 0).InheritedStyle.ForeColor.ToArgb())
                    ' Mono shows the same dialog form again, which the harness answers only once.
                    f.ColorDialog1 = New ColorDialog With {.Color = Color.Blue}
                    Ui.Antworten(Ui.Drücke("OK"))

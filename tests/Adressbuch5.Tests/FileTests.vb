@@ -73,6 +73,9 @@ Public Class FileTests
                    Assert.Equal("Wo", f.Column2.HeaderText)
                    Assert.Equal("Bert", f.DataGridView1(0, 1).Value)
                    Assert.Equal(3, f.DataGridView1.RowCount)
+                   Assert.Equal("Anzahl Adressen: 2", f.ToolStripStatusLabel5.Text)
+                   f.NeuToolStripButton.PerformClick()
+                   Assert.Equal("Anzahl Adressen: 0", f.ToolStripStatusLabel5.Text)
                End Sub)
     End Sub
 
@@ -104,7 +107,7 @@ Public Class FileTests
     <Fact>
     Public Sub ImportsAnOutlookCsvFile()
         Dim datei = Ui.NeueDatei(".csv")
-        File.WriteAllText(datei, "Anna;Weg 1;Berlin" & vbCrLf & "Bert;Weg 2;Bonn" & vbCrLf)
+        File.WriteAllText(datei, "Anna;Weg 1;Berlin" & vbCrLf & "Bert;Weg 2;Bonn" & vbCrLf & "Cora;Weg 3;Celle" & vbCrLf)
         Ui.Run(Sub()
                    Dim f = Ui.Start()
                    Ui.Antworten(Ui.Drücke("OK"), Ui.Drücke("OK"), Ui.Datei(datei))
@@ -112,6 +115,12 @@ Public Class FileTests
                    Assert.Equal(3, Ui.Dialoge.Count)
                    Assert.Equal("Wohnort", f.DataGridView1.Columns(2).HeaderText)
                    Assert.Equal("Bonn", f.DataGridView1(2, 1).Value)
+                   Assert.Equal("Cora", f.DataGridView1(0, 2).Value)
+                   ' The grid lays out its rows, then paints every cell as the window does.
+                   Ui.Warten()
+                   Using bild As New Drawing.Bitmap(f.DataGridView1.Width, f.DataGridView1.Height)
+                       f.DataGridView1.DrawToBitmap(bild, New Drawing.Rectangle(Drawing.Point.Empty, bild.Size))
+                   End Using
                End Sub)
     End Sub
 
