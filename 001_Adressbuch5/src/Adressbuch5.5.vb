@@ -594,7 +594,7 @@ On Error Resume Next
     End Sub
 
     Private Sub DataGridView1_ForeColorChanged(sender As Object, e As EventArgs) Handles DataGridView1.ForeColorChanged
-        DataGridView1.DefaultCellStyle.ForeColor = DataGridView1.ForeColor
+        DataGridView1.DefaultCellStyle.ForeColor = Color.FromArgb(255, DataGridView1.ForeColor)
     End Sub
 
 End Class

@@ -40,6 +40,7 @@ Public Class FileTests
         File.WriteAllText(datei, "Name;Straße;" & vbCrLf & "Anna;Weg 1;" & vbCrLf)
         Ui.Run(Sub()
                    Dim f = Ui.Start(datei:=datei)
+                   Assert.Equal(Drawing.Color.Black.ToArgb(), f.DataGridView1(0, 0).InheritedStyle.ForeColor.ToArgb())
                    f.DataGridView1(1, 0).Value = "Weg 9"
                    f.SpeichernToolStripButton.PerformClick()
                    Assert.Empty(Ui.Dialoge)
