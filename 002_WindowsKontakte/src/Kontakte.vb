@@ -34,94 +34,94 @@ Public Class Kontakte
                 If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Business<", ">Fax<", KontaktKarte)
             Case "Mobile"
                 ErgAusleseRoutine = Auslesen_Kontakt_Zusatz(">Cellular<", "</c:Number><c:LabelCollection>", KontaktKarte)
-                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
+                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Cellular<", "</c:Number><c:LabelCollection>", KontaktKarte)
             Case "eMail"
                 ErgAusleseRoutine = Auslesen_Kontakt_Zusatz(">Preferred<", "</c:Address><c:LabelCollection>", KontaktKarte)
-                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
+                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Preferred<", "</c:Address><c:LabelCollection>", KontaktKarte)
             Case "VollständigerName"
                 ErgAusleseRoutine = Auslesen_Kontakt_Zusatz("</c:Name></c:NameCollection>", "</c:FormattedName>", KontaktKarte)
-                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
+                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, "</c:Name></c:NameCollection>", "</c:FormattedName>", KontaktKarte)
             Case "Firma"
                 ErgAusleseRoutine = Auslesen_Kontakt_Zusatz(">Business<", "</c:Company>", KontaktKarte)
-                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
+                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Business<", "</c:Company>", KontaktKarte)
             Case "Position"
                 ErgAusleseRoutine = Auslesen_Kontakt_Zusatz(">Business<", "</c:JobTitle>", KontaktKarte)
-                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
+                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Business<", "</c:JobTitle>", KontaktKarte)
             Case "HpArbeit"
                 ErgAusleseRoutine = Auslesen_Kontakt_Zusatz(">Business<", "</c:Value>", KontaktKarte)
-                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
+                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Business<", "</c:Value>", KontaktKarte)
             Case "HpPrivat"
                 ErgAusleseRoutine = Auslesen_Kontakt_Zusatz(">Personal<", "</c:Value>", KontaktKarte)
-                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
+                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", "</c:Value>", KontaktKarte)
             Case "Vorname"
                 ErgAusleseRoutine = Auslesen_Kontakt_Zusatz("></c:Name></c:NameCollection><", "</c:GivenName>", KontaktKarte)
-                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
+                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, "></c:Name></c:NameCollection><", "</c:GivenName>", KontaktKarte)
             Case "Vorname2"
                 ErgAusleseRoutine = Auslesen_Kontakt_Zusatz("></c:Name></c:NameCollection><", "</c:MiddleName>", KontaktKarte)
-                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
+                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, "></c:Name></c:NameCollection><", "</c:MiddleName>", KontaktKarte)
             Case "Nachname"
                 ErgAusleseRoutine = Auslesen_Kontakt_Zusatz("</c:Name></c:NameCollection>", "</c:FamilyName>", KontaktKarte)
-                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
+                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, "</c:Name></c:NameCollection>", "</c:FamilyName>", KontaktKarte)
             Case "TitelPersonlich"
                 ErgAusleseRoutine = Auslesen_Kontakt_Zusatz("</c:Name></c:NameCollection>", "</c:Title>", KontaktKarte)
-                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
+                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, "</c:Name></c:NameCollection>", "</c:Title>", KontaktKarte)
             Case "SpitzName"
                 ErgAusleseRoutine = Auslesen_Kontakt_Zusatz("</c:Name></c:NameCollection>", "</c:NickName>", KontaktKarte)
-                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
+                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, "</c:Name></c:NameCollection>", "</c:NickName>", KontaktKarte)
             Case "StrassePriv"
                 ErgAusleseRoutine = Auslesen_Kontakt_Zusatz(">Personal<", "</c:Street>", KontaktKarte)
-                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
+                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", "</c:Street>", KontaktKarte)
             Case "OrtPriv"
                 ErgAusleseRoutine = Auslesen_Kontakt_Zusatz(">Personal<", "</c:Locality>", KontaktKarte)
-                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
+                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", "</c:Locality>", KontaktKarte)
             Case "BundesLandPriv"
                 ErgAusleseRoutine = Auslesen_Kontakt_Zusatz(">Personal<", "</c:Region>", KontaktKarte)
-                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
+                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", "</c:Region>", KontaktKarte)
             Case "PlzPriv"
                 ErgAusleseRoutine = Auslesen_Kontakt_Zusatz(">Personal<", "</c:PostalCode>", KontaktKarte)
-                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
+                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", "</c:PostalCode>", KontaktKarte)
             Case "LandPriv"
                 ErgAusleseRoutine = Auslesen_Kontakt_Zusatz(">Personal<", "</c:Country>", KontaktKarte)
-                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
+                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", "</c:Country>", KontaktKarte)
             Case "StrasseArb"
                 ErgAusleseRoutine = Auslesen_Kontakt_Zusatz(">Business<", "</c:Street>", KontaktKarte)
-                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
+                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Business<", "</c:Street>", KontaktKarte)
             Case "OrtArb"
                 ErgAusleseRoutine = Auslesen_Kontakt_Zusatz(">Business<", "</c:Locality>", KontaktKarte)
-                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
+                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Business<", "</c:Locality>", KontaktKarte)
             Case "BundesLandArb"
                 ErgAusleseRoutine = Auslesen_Kontakt_Zusatz(">Business<", "</c:Region>", KontaktKarte)
-                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
+                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Business<", "</c:Region>", KontaktKarte)
             Case "PlzArb"
                 ErgAusleseRoutine = Auslesen_Kontakt_Zusatz(">Business<", "</c:PostalCode>", KontaktKarte)
-                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
+                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Business<", "</c:PostalCode>", KontaktKarte)
             Case "LandArb"
                 ErgAusleseRoutine = Auslesen_Kontakt_Zusatz(">Business<", "</c:Country>", KontaktKarte)
-                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
+                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Business<", "</c:Country>", KontaktKarte)
             Case "Geschlecht"
                 ErgAusleseRoutine = Auslesen_Allgemein("</c:Gender>", "", KontaktKarte)
-                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
+                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, "</c:Gender>", "", KontaktKarte)
             Case "Geburtstag"
                 ErgAusleseRoutine = Auslesen_Kontakt_Zusatz("wab:Birthday", "</c:Value>", KontaktKarte)
-                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
+                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, "wab:Birthday", "</c:Value>", KontaktKarte)
             Case "Jahrestag"
                 ErgAusleseRoutine = Auslesen_Kontakt_Zusatz(">wab:Anniversary</", "</c:Value>", KontaktKarte)
-                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
+                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">wab:Anniversary</", "</c:Value>", KontaktKarte)
             Case "Partner"
                 ErgAusleseRoutine = Auslesen_Kontakt_Zusatz(">wab:Spouse<", "</c:FormattedName>", KontaktKarte)
-                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
+                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">wab:Spouse<", "</c:FormattedName>", KontaktKarte)
             Case "Anmerkung"
                 ErgAusleseRoutine = Auslesen_Allgemein("</c:Notes>", "", KontaktKarte)
-                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
+                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, "</c:Notes>", "", KontaktKarte)
             Case "Pager"
                 ErgAusleseRoutine = Auslesen_Parse(">Pager</c:Label>", "</c:Number><c:LabelCollection>", KontaktKarte)
-                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
+                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Pager</c:Label>", "</c:Number><c:LabelCollection>", KontaktKarte)
             Case "ErstelltAm"
                 ErgAusleseRoutine = ErstelltAm_lesen(KontaktKarte)
                 If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
             Case "Bild"
                 ErgAusleseRoutine = Auslesen_Allgemein("</c:Url><c:LabelCollection>", "", KontaktKarte)
-                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
+                If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, "</c:Url><c:LabelCollection>", "", KontaktKarte)
             Case "Kinder"
                 If AndernLesen = "Andern" Then Schreiben_Zeilenweise(WasSchreiben, ErgAusleseRoutine, ">Personal<", ">Voice<", KontaktKarte)
             Case Else
@@ -140,8 +140,8 @@ Public Class Kontakte
     End Function
 
     ''' <summary>
-    ''' Every occurrence of WasWegNehmen is replaced, but only on lines that hold both Parse0 and
-    ''' Parse1. All other lines are written back as read.
+    ''' Every element value WasWegNehmen, written as "&gt;WasWegNehmen&lt;", is replaced, but only on
+    ''' lines that hold both Parse0 and Parse1. All other lines are written back as read.
     ''' </summary>
     Private Shared Sub Schreiben_Zeilenweise(ByVal WasSchreiben$, ByVal WasWegNehmen$, ByVal Parse0$, ByVal Parse1$, ByVal KontaktKarte$)
 
@@ -155,8 +155,8 @@ Public Class Kontakte
         Dim StreamWriter As New StreamWriter(KontaktKarte)
         For Each Zeile In StreamReader
 
-            If Zeile.Contains(Parse0) = True AndAlso Zeile.Contains(Parse1) = True Then
-                Zeile = Replace(Zeile, WasWegNehmen, WasSchreiben)
+            If Zeile.Contains(Parse0) = True AndAlso Zeile.Contains(Parse1) = True AndAlso WasWegNehmen <> "" Then
+                Zeile = Replace(Zeile, ">" & WasWegNehmen & "<", ">" & WasSchreiben & "<")
                 StreamWriter.WriteLine(Zeile)
             Else
                 StreamWriter.WriteLine(Zeile)
@@ -169,8 +169,8 @@ Public Class Kontakte
 
 
     ''' <summary>
-    ''' Splits the file into entries that each start at "ElementID=" and run up to the next capital
-    ''' E. The last entry holding both Parse0 and Parse1 wins. A missing or blank path gives "".
+    ''' Splits the file into entries that each start at "ElementID=" and run up to the next one. The
+    ''' last entry holding both Parse0 and Parse1 wins. A missing or blank path gives "".
     ''' </summary>
     Private Shared Function Auslesen_Kontakt(ByVal Parse0$, ByVal Parse1$, ByVal Parse2$, ByVal KontaktKarte$) As String
         Dim ErgAuslese$ = ""
@@ -187,10 +187,9 @@ Public Class Kontakte
 
             Dim content As String = reader.ReadToEnd()
 
-            ' Splitting on "E" drops that letter, so it is put back below. Any other capital E in
-            ' the text also cuts an entry short, and that piece is dropped unless it starts with
-            ' "lementID=".
-            For Each LaufEintrag In content.Split("E"c)
+            ' Splitting on the "E" of "ElementID=" drops that letter, so it is put back below. The
+            ' text before the first entry is dropped.
+            For Each LaufEintrag In Text.RegularExpressions.Regex.Split(content, "E(?=lementID=)")
 
                 ' From here on, any runtime error in this method is skipped. A failed Mid then
                 ' leaves ErgAuslese at the value from an earlier entry.
@@ -262,7 +261,7 @@ Public Class Kontakte
 
             Dim content As String = reader.ReadToEnd()
 
-            For Each LaufEintrag In content.Split("E"c)
+            For Each LaufEintrag In Text.RegularExpressions.Regex.Split(content, "E(?=lementID=)")
 
                 On Error Resume Next
                 LaufEintrag = LaufEintrag.Trim

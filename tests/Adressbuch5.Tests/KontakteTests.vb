@@ -22,8 +22,8 @@ Public Class KontakteTests
 
     <Fact>
     Public Sub ReadsTheNamedFieldsOfACard()
-        Dim pfad = Karte("Anna Muster")
-        Assert.Equal("Anna Muster", Kontakte.Kontakt_LesenUndAndern("VollständigerName", "", pfad, "Lesen"))
+        Dim pfad = Karte("Eva Muster")
+        Assert.Equal("Eva Muster", Kontakte.Kontakt_LesenUndAndern("VollständigerName", "", pfad, "Lesen"))
         Assert.Equal("0301234", Kontakte.Kontakt_LesenUndAndern("TelefonPrivat", "", pfad, "Lesen"))
         Assert.Equal("0409876", Kontakte.Kontakt_LesenUndAndern("TelefonArbeit", "", pfad, "Lesen"))
         Assert.Equal("0171555", Kontakte.Kontakt_LesenUndAndern("Mobile", "", pfad, "Lesen"))
@@ -48,6 +48,8 @@ Public Class KontakteTests
         Assert.Equal("0301234", Kontakte.Kontakt_LesenUndAndern("TelefonPrivat", "0309999", pfad, "Andern"))
         Assert.Equal("0309999", Kontakte.Kontakt_LesenUndAndern("TelefonPrivat", "", pfad, "Lesen"))
         Assert.Equal("0409876", Kontakte.Kontakt_LesenUndAndern("TelefonArbeit", "", pfad, "Lesen"))
+        Assert.Equal("Hauptstr. 1", Kontakte.Kontakt_LesenUndAndern("StrassePriv", "Eichenweg 5", pfad, "Andern"))
+        Assert.Equal("Eichenweg 5", Kontakte.Kontakt_LesenUndAndern("StrassePriv", "", pfad, "Lesen"))
     End Sub
 
     <Fact>
