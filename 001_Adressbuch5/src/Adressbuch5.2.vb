@@ -250,10 +250,10 @@ Partial Public Class Adressbuch5
             .FileName = ""
             .InitialDirectory = "Pfad"
             .Title = "Speichern unter"
-            .ShowDialog()
+            If .ShowDialog() <> DialogResult.OK Then Exit Sub
         End With
 
-        GridboxSave(ListBox1, SaveFileDialog1.FileName)
+        If Not GridboxSave(ListBox1, SaveFileDialog1.FileName) Then Exit Sub
         ToolStripStatusLabel1.Text = SaveFileDialog1.FileName
         Dim filename = SaveFileDialog1.FileName
         ' The last file name and the interface language are kept per user in the registry,
@@ -271,7 +271,7 @@ Partial Public Class Adressbuch5
             ' False overwrites any existing file. Encoding.Default writes in the system ANSI code
             ' page, not UTF-8.
             Writer = New StreamWriter(Filename, False, Encoding.Default)
-            Dim ZweiteZeile = DataGridView1.Rows(1).Cells(0)
+            Dim ZweiteZeile = If(DataGridView1.Rows.Count > 1, DataGridView1.Rows(1).Cells(0), Nothing)
             ' Each header and each row ends with a trailing semicolon, for example
             ' "Name;Straße;...;Sonstiges;".
             Writer.Write(Column1.HeaderText & ";")
@@ -377,12 +377,13 @@ Partial Public Class Adressbuch5
             ' This overwrites the schrift value stored a few lines above with the item's text, so
             ' the later value is the one saved.
             Dim Beschriftung As New RibbonLabel
-            Beschriftung.Text = CStr(ToolStripComboBox1.SelectedItem.text)
+            Beschriftung.Text = CStr(ToolStripComboBox1.SelectedItem)
             My.Settings.schrift = Beschriftung.Text
 
             My.Settings.Save()
-           
+            Rückgabe = True
         Catch ex As Exception
+            MsgBox(ex.Message)
         Finally
             If Not IsNothing(Writer) Then Writer.Close()
         End Try
@@ -396,7 +397,7 @@ Partial Public Class Adressbuch5
             ' Writes next to the chosen file, with "2" added to the name: "liste.txt" becomes
             ' "liste.txt2". Only the first eight headers are written, each followed by " ;".
             Writer = New StreamWriter(SaveFileDialog1.FileName & "2", False, Encoding.Default)
-            Dim ZweiteZeile = DataGridView1.Rows(1).Cells(0)
+            Dim ZweiteZeile = If(DataGridView1.Rows.Count > 1, DataGridView1.Rows(1).Cells(0), Nothing)
             Writer.Write(Column1.HeaderText & " ;")
             Writer.Write(Column2.HeaderText & " ;")
             Writer.Write(Column3.HeaderText & " ;")

@@ -8,12 +8,12 @@ Partial Public Class Adressbuch5
 
     Private Sub ÖffnenToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ÖffnenToolStripMenuItem.Click
         On Error Resume Next
-        ' The grid is emptied before the dialog is shown, so cancelling leaves it empty.
-        DataGridView1.Rows.Clear()
-        NeuToolStripMenuItem_Click(sender, e)
         Using MyOpenFileDialog As New OpenFileDialog
             MyOpenFileDialog.Filter = "Textdokument (*.txt)|*.txt|WordPad-Dokument (*.rtf)|*.rtf|OpenOffice Dokument (*.odt)|*.odt|Excel Dokument (*.xlsx)|*.xlsx|Word Dokument (*.docx)|*.docx|Alle Dateien (*.*)|*.*"
             If MyOpenFileDialog.ShowDialog = DialogResult.OK Then
+                ' The grid is emptied only once a file is chosen, so cancelling keeps it.
+                DataGridView1.Rows.Clear()
+                NeuToolStripMenuItem_Click(sender, e)
                 If System.IO.File.Exists(MyOpenFileDialog.FileName) = True Then
                     Dim MyText As System.IO.StreamReader
                     Dim FileName As String = MyOpenFileDialog.FileName
@@ -135,7 +135,7 @@ Partial Public Class Adressbuch5
             SaveFileDialog1.FileName = ToolStripStatusLabel1.Text
             With SaveFileDialog1
                 .Filter = "Textdateien (*.txt)|*.txt|Worddateien (*.doc)|*.doc|Alle Dateien (*.*)|*.*"
-                GridboxSave(ListBox1, SaveFileDialog1.FileName)
+                If Not GridboxSave(ListBox1, SaveFileDialog1.FileName) Then Exit Sub
                 My.Settings.Save()
             End With
         Else
@@ -143,8 +143,9 @@ Partial Public Class Adressbuch5
         End If
         Dim dateiname = SaveFileDialog1.FileName
         ' The file name and the language are written to the current user's registry on every save,
-        ' whichever branch ran.
-        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Mellezo\Adressbuch", "Dateiname", dateiname)
+        ' whichever branch ran. A cancelled or failed Save As leaves the status bar empty and the
+        ' stored file name as it was.
+        If ToolStripStatusLabel1.Text <> "" Then My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Mellezo\Adressbuch", "Dateiname", dateiname)
 
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Mellezo\Adressbuch", "Sprache", langu)
         If RibbonButton15.Checked = True Then
@@ -258,7 +259,7 @@ exit2:
         On Error Resume Next
         On Error Resume Next
 
-        For zeile = 0 To DataGridView1.RowCount
+        For zeile = 0 To DataGridView1.RowCount - 1
 
             Dim datum As Date
             Dim datum1 = DateValue(Now)
@@ -271,13 +272,14 @@ exit2:
             ' Column 0 supplies the name shown in the reminder.
             Dim datum3 = DataGridView1(0, zeile).Value
 
-            ' Days from today to the birthday in column 5, year included. Example: a date two days
-            ' from now gives 2, and a date in an earlier year gives a negative number.
-            Dim datumdifferenz = DateDiff(DateInterval.Day, datum, geburtstag)
+            ' Days from today to the next birthday in column 5; the year of birth is left out.
+            ' Example: a date two days from now in any year gives 2.
+            Dim datumdifferenz = DateDiff(DateInterval.Day, datum, DateSerial(Year(datum), Month(geburtstag), Microsoft.VisualBasic.Day(geburtstag)))
+            If datumdifferenz < 0 Then datumdifferenz = DateDiff(DateInterval.Day, datum, DateSerial(Year(datum) + 1, Month(geburtstag), Microsoft.VisualBasic.Day(geburtstag)))
             If IsDate(geburtstag) Then
 
-                ' Only differences of 0, 1 and 2 produce a message. Any other value on a dated row
-                ' leaves the method, skipping the remaining rows and the Timer2.Stop below.
+                ' Only differences of 0, 1 and 2 produce a message. Any other value goes on with the
+                ' next row.
                 Select Case datumdifferenz
                     Case 0
                         If datumdifferenz <> "" Then
@@ -318,12 +320,11 @@ exit2:
                             End Select
                         End If
                     Case Else
-                        Exit Sub
+                        Continue For
                 End Select
             End If
         Next
 
-        ' Reached only if no dated row left the method early.
         Timer2.Stop()
     End Sub
 

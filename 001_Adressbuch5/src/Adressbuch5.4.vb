@@ -226,16 +226,18 @@ Partial Public Class Adressbuch5
                 zeile = Reader.ReadLine()
 
                 'Feld= separate strings in the line.
-                Feld = Split(zeile, ";")
+                Feld = Split(zeile, ";", dt.Columns.Count)
                 'Create a new row, assign the values and add it to the datatable.
                 Dim dr As DataRow = dt.NewRow()
                 ' Split keeps quotation marks and cuts at every semicolon, which is why the
                 ' messages above ask for semicolons and no quotes. A line with fewer than ten
-                ' fields leaves the remaining columns empty.
+                ' fields leaves the remaining columns empty; from the tenth on, all goes into the
+                ' last column, which is removed below.
                 dr.ItemArray = Feld
                 dt.Rows.Add(dr)
                 'Loop until the file is at the end.
             End While
+            Reader.Close()
             dt.Columns.RemoveAt(9)
             DataGridView1.DataSource = dt
 
@@ -272,7 +274,8 @@ Partial Public Class Adressbuch5
     End Sub
 
     Private Sub SaveGridDataInFile(ByRef fName As String)
-        On Error Resume Next
+        ' A failed write shows its error instead of the message below.
+        On Error GoTo Fehler
         ' HeaderText is written, so the header line follows the language chosen in
         ' EnglischToolStripMenuItem_Click. Hidden columns are included.
         Dim headers = DataGridView1.Columns.Cast(Of DataGridViewColumn).[Select](Function(header) header.HeaderText).ToArray()
@@ -303,6 +306,9 @@ Partial Public Class Adressbuch5
                        "Export in csv-Datei")
 
         End Select
+        Exit Sub
+Fehler:
+        MsgBox(Err.Description)
     End Sub
 
 
@@ -476,15 +482,16 @@ Partial Public Class Adressbuch5
         dragIndex = DataGridView1.HitTest(
         clientPoint.X, clientPoint.Y).RowIndex
         ' If the drag operation was a move then remove and insert the row.
-        If e.Effect = DragDropEffects.Move Then
+        If e.Effect = DragDropEffects.Move AndAlso DataGridView1.DataSource Is Nothing Then
             Dim dragRow As DataGridViewRow = CType(
                 e.Data.GetData(
                 GetType(DataGridViewRow)),
                 DataGridViewRow)
             ' HitTest gives -1 when the drop point is not over a row, such as below the last one.
-            ' The row then goes to the end.
-            If dragIndex < 0 Then
-                dragIndex = DataGridView1.RowCount - 1
+            ' The row then goes to the end, before the empty new-entry row, as it does when dropped
+            ' on that row.
+            If dragIndex < 0 OrElse dragIndex = DataGridView1.RowCount - 1 Then
+                dragIndex = DataGridView1.RowCount - 2
             End If
             ' Removing before inserting shifts the rows below fromIndex up by one, so dragIndex
             ' counts positions after the removal. Dragging row 2 onto row 5 lands it after the old

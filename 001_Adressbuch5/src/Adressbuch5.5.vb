@@ -179,7 +179,7 @@ On Error Resume Next
             Dim str As String
             str = e.Result
 
-            If str = My.Application.Info.Version.ToString Then
+            If str.Trim = My.Application.Info.Version.ToString Then
                 MsgBox("Deine Version ist aktuell. Es ist kein Update notwendig.", 0, "Aktuelle Version: " & My.Application.Info.Version.ToString)
             Else
                 MsgBox("Es ist ein Update verfügbar", 0, "Neuer Version: " & str)

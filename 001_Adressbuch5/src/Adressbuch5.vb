@@ -121,9 +121,9 @@ Partial Public Class Adressbuch5
         ' rather than aborting.
         On Error Resume Next
         Dim Wert1 = DataGridView1.CurrentRow.Cells(0).Value
-        Dim index As Integer
-        ' index is still 0 when it is read, so the row comes from SelectedCells(0).
-        index = DataGridView1.SelectedCells(index).RowIndex
+        Dim index As Integer = -1
+        ' With no selected cell index stays -1, RemoveAt fails and no row is deleted.
+        index = DataGridView1.SelectedCells(0).RowIndex
         Dim antwort
         Select Case langu
             Case "englisch"

@@ -4,8 +4,10 @@ Public Class Detail
     Private Sub okbutton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles okbutton.Click
 
    
-        ' Any failing step, such as having no current row, is skipped and the dialog still closes.
+        ' Any failing step is skipped and the dialog still closes.
         On Error Resume Next
+        ' With no current row there is no row to change, so an edit changes nothing.
+        If Adressbuch5.DataGridView1.CurrentRow Is Nothing AndAlso (Me.Text = "Adresse ändern" OrElse Me.Text = "Change adress") Then Me.Close() : Exit Sub
 
         ' The window title picks the mode: either edit title replaces the current row, any other
         ' title adds a new one.
@@ -108,10 +110,9 @@ Public Class Detail
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
 
         OpenFileDialog1.Filter = "Grafik Dateien |*.jpg; *.gif;*.bmp|JPG Dateien (*.jpg)|*.jpg|Gif Dateien (*.gif)|*.gif|Bitmap Dateien (*.bmp)|*.bmp|PNG Dateien (*.png)|*.png|Alle Dateien (*.*)|*.*"
-        ' Clearing the name means a cancelled dialog yields an empty path rather than the
-        ' designer's default name, which clears the picture.
+        ' A cancelled dialog keeps the picture and its path.
         OpenFileDialog1.FileName = ""
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
         PictureBox1.ImageLocation = OpenFileDialog1.FileName
         TextBox9.Text = PictureBox1.ImageLocation

@@ -47,6 +47,11 @@ Public Class DetailTests
                    Assert.Equal(4, f.DataGridView1.RowCount)
                    Assert.Equal({"Bert", "Weg 22", "Bonn", "Cora"},
                                 {f.DataGridView1(0, 1).Value, f.DataGridView1(1, 1).Value, f.DataGridView1(2, 1).Value, f.DataGridView1(0, 2).Value})
+                   ' With no current row OK changes no row.
+                   f.ToolStripButton7.PerformClick()
+                   f.DataGridView1.CurrentCell = Nothing
+                   d.okbutton.PerformClick()
+                   Assert.Equal({"Anna", "Bert", "Cora"}, {f.DataGridView1(0, 0).Value, f.DataGridView1(0, 1).Value, f.DataGridView1(0, 2).Value})
                End Sub)
     End Sub
 
@@ -69,6 +74,9 @@ Public Class DetailTests
                    Ui.Löse(d.PictureBox1, "Click")
                    Assert.Equal(bild, d.TextBox9.Text)
                    Assert.Equal(bild, Global.Adressbuch5.My.MySettings.Default.Bild)
+                   Ui.Warten()
+                   Ui.Löse(d.PictureBox1, "Click")
+                   Assert.Equal(bild, d.TextBox9.Text)
                    d.BildLöschenToolStripMenuItem.PerformClick()
                    Assert.Equal("", d.TextBox9.Text)
                    Assert.Null(d.PictureBox1.Image)

@@ -29,6 +29,11 @@ Public Class EditTests
                    f.adresselöschen.PerformClick()
                    Assert.Equal("Anna,Cora,", Namen(f))
                    Assert.Equal("Anzahl Adressen: 2", f.ToolStripStatusLabel5.Text)
+                   f.DataGridView1.CurrentCell = Nothing
+                   f.DataGridView1.ClearSelection()
+                   Ui.Antworten(Ui.Drücke("Yes"))
+                   f.adresselöschen.PerformClick()
+                   Assert.Equal("Anna,Cora,", Namen(f))
                End Sub)
     End Sub
 
@@ -43,17 +48,18 @@ Public Class EditTests
                    f.NachUntenToolStripMenuItem.PerformClick()
                    Assert.Equal("Anna,Bert,Cora", Namen(f))
                    Assert.Equal(1, g.CurrentRow.Index)
-                   ' Drag row 1 onto row 3 with the real pointer: press, move, release.
+                   ' Drag row 1 onto row 3, then below the last row, with the real pointer: press, move, release.
                    Dim von = g.PointToScreen(g.GetCellDisplayRectangle(0, 0, False).Location + New Size(5, 5))
-                   Dim nach = g.PointToScreen(g.GetCellDisplayRectangle(0, 2, False).Location + New Size(5, 5))
-                   Dim maus = Diagnostics.Process.Start("xdotool", String.Format(
-                       "mousemove {0} {1} sleep 0.3 mousedown 1 sleep 0.3 mousemove {0} {2} sleep 0.3 mousemove {0} {3} sleep 0.3 mousemove {4} {3} sleep 0.3 mousemove {5} {3} sleep 0.5 mouseup 1",
-                       von.X, von.Y, von.Y + 10, nach.Y, von.X + 5, von.X + 10))
-                   Do Until maus.HasExited
-                       Ui.Warten(100)
-                   Loop
-                   Ui.Warten()
-                   Assert.Equal("Bert,Cora,Anna", Namen(f))
+                   For Each nach In {g.PointToScreen(g.GetCellDisplayRectangle(0, 2, False).Location + New Size(5, 5)), g.PointToScreen(New Point(von.X, g.Height - 5))}
+                       Dim maus = Diagnostics.Process.Start("xdotool", String.Format(
+                           "mousemove {0} {1} sleep 0.3 mousedown 1 sleep 0.3 mousemove {0} {2} sleep 0.3 mousemove {0} {3} sleep 0.3 mousemove {4} {3} sleep 0.3 mousemove {5} {3} sleep 0.5 mouseup 1",
+                           von.X, von.Y, von.Y + 10, nach.Y, von.X + 5, von.X + 10))
+                       Do Until maus.HasExited
+                           Ui.Warten(100)
+                       Loop
+                       Ui.Warten()
+                   Next
+                   Assert.Equal("Cora,Anna,Bert", Namen(f))
                End Sub)
     End Sub
 

@@ -46,6 +46,12 @@ Public Class FileTests
                    Assert.Empty(Ui.Dialoge)
                    Assert.StartsWith("Anna;Weg 9;", File.ReadAllLines(datei)(1))
                    Assert.Equal(datei, Microsoft.Win32.Registry.GetValue(Ui.Schlüssel, "Dateiname", Nothing))
+                   ' A cancelled Save As and a failed save keep the stored file; the failure is shown.
+                   f.ToolStripButton14.PerformClick()
+                   f.ToolStripStatusLabel1.Text = Path.Combine(datei, "x.txt")
+                   f.SpeichernToolStripButton.PerformClick()
+                   Assert.Equal(2, Ui.Dialoge.Count)
+                   Assert.Equal(datei, Microsoft.Win32.Registry.GetValue(Ui.Schlüssel, "Dateiname", Nothing))
                End Sub)
     End Sub
 
@@ -68,6 +74,9 @@ Public Class FileTests
         File.WriteAllText(datei, "Wer;Wo;" & vbCrLf & "Anna;Weg 1;" & vbCrLf & vbCrLf & "Bert;Weg 2;" & vbCrLf)
         Ui.Run(Sub()
                    Dim f = Ui.Start()
+                   f.DataGridView1.Rows.Add("Zoe")
+                   f.ÖffnenToolStripMenuItem.PerformClick()
+                   Assert.Equal("Zoe", f.DataGridView1(0, 0).Value)
                    Ui.Antworten(Ui.Datei(datei))
                    f.ÖffnenToolStripMenuItem.PerformClick()
                    Assert.Equal(datei, f.ToolStripStatusLabel1.Text)
@@ -108,7 +117,7 @@ Public Class FileTests
     <Fact>
     Public Sub ImportsAnOutlookCsvFile()
         Dim datei = Ui.NeueDatei(".csv")
-        File.WriteAllText(datei, "Anna;Weg 1;Berlin" & vbCrLf & "Bert;Weg 2;Bonn" & vbCrLf & "Cora;Weg 3;Celle" & vbCrLf)
+        File.WriteAllText(datei, "Anna;Weg 1;Berlin" & vbCrLf & "Bert;Weg 2;Bonn" & vbCrLf & "Cora;Weg 3;Celle" & vbCrLf & "Dora;Weg 4;Dorf;1;2;3;4;5;6;7;8;9" & vbCrLf)
         Ui.Run(Sub()
                    Dim f = Ui.Start()
                    Ui.Antworten(Ui.Drücke("OK"), Ui.Drücke("OK"), Ui.Datei(datei))
@@ -117,6 +126,7 @@ Public Class FileTests
                    Assert.Equal("Wohnort", f.DataGridView1.Columns(2).HeaderText)
                    Assert.Equal("Bonn", f.DataGridView1(2, 1).Value)
                    Assert.Equal("Cora", f.DataGridView1(0, 2).Value)
+                   Assert.Equal("Dorf", f.DataGridView1(2, 3).Value)
                    ' The grid lays out its rows, then paints every cell as the window does.
                    Ui.Warten()
                    Using bild As New Drawing.Bitmap(f.DataGridView1.Width, f.DataGridView1.Height)
@@ -138,6 +148,9 @@ Public Class FileTests
                    Assert.Equal("Bert,Weg 2,Bonn,,,,,,,", zeilen(2))
                    Assert.Equal(4, zeilen.Length)
                    Assert.Contains("Export in csv-Datei", Ui.Dialoge(1))
+                   Ui.Antworten(Ui.Datei(Path.Combine(datei, "x.csv")), Ui.Drücke("OK"))
+                   f.RibbonButton43.PerformClick()
+                   Assert.DoesNotContain("Export in csv-Datei", Ui.Dialoge(3))
                End Sub)
     End Sub
 End Class
