@@ -374,8 +374,7 @@ Partial Public Class Adressbuch5
                 My.Settings.ton = "aus"
             Else : My.Settings.ton = "ein"
             End If
-            ' This overwrites the schrift value stored a few lines above with the item's text, so
-            ' the later value is the one saved.
+            ' This stores the same item as the schrift value a few lines above.
             Dim Beschriftung As New RibbonLabel
             Beschriftung.Text = CStr(ToolStripComboBox1.SelectedItem)
             My.Settings.schrift = Beschriftung.Text

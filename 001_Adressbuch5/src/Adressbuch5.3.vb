@@ -274,8 +274,9 @@ exit2:
 
             ' Days from today to the next birthday in column 5; the year of birth is left out.
             ' Example: a date two days from now in any year gives 2.
-            Dim datumdifferenz = DateDiff(DateInterval.Day, datum, DateSerial(Year(datum), Month(geburtstag), Microsoft.VisualBasic.Day(geburtstag)))
-            If datumdifferenz < 0 Then datumdifferenz = DateDiff(DateInterval.Day, datum, DateSerial(Year(datum) + 1, Month(geburtstag), Microsoft.VisualBasic.Day(geburtstag)))
+            Dim naechsterGeburtstag = DateSerial(Year(datum), Month(geburtstag), Microsoft.VisualBasic.Day(geburtstag))
+            If naechsterGeburtstag < datum Then naechsterGeburtstag = naechsterGeburtstag.AddYears(1)
+            Dim datumdifferenz = DateDiff(DateInterval.Day, datum, naechsterGeburtstag)
             If IsDate(geburtstag) Then
 
                 ' Only differences of 0, 1 and 2 produce a message. Any other value goes on with the
