@@ -422,6 +422,7 @@ Fehler:
                     End If
                 Next
             End With
+            reader.Close()
         End If
 
         Select Case My.Settings.schrift
