@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-' Jobs 6, 7, 23 and 29: the windows Detail and Dialog1.
+' The windows Detail and Dialog1.
 Public Class DetailTests
 
     Private Shared Function NeuesBild() As String

@@ -1,7 +1,7 @@
 Imports System.Drawing
 Imports System.Windows.Forms
 
-' Jobs 8-13: delete, move, font, colours, rename and hide columns.
+' Delete, move, font, colours, rename and hide columns.
 Public Class EditTests
 
     Private Shared Function Drei() As Global.Adressbuch5.Adressbuch5

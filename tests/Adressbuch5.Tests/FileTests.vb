@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-' Jobs 1-5 and 19-21: the address book files, the two imports and the export.
+' The address book files, the two imports and the export.
 Public Class FileTests
 
     Private Shared Sub Füllen(f As Global.Adressbuch5.Adressbuch5)

@@ -1,6 +1,6 @@
 Imports System.Net.Sockets
 
-' Jobs 22, 24 and 25: update check against the stand-in server, the Info window and help.
+' Update check against the stand-in server, the Info window and help.
 Public Class HelpTests
 
     Private Shared Function Meldung(f As Global.Adressbuch5.Adressbuch5, version As String, server As Boolean) As String

@@ -1,6 +1,6 @@
 Imports Windows_Kontakte
 
-' Jobs 31-33: the contact card library on a small card in the Windows Contacts layout.
+' The contact card library on a small card in the Windows Contacts layout.
 Public Class KontakteTests
 
     Friend Shared Function Karte(name As String, Optional erstellt As String = "<c:CreationDate>2020-03-04T05:06:07Z</c:CreationDate>") As String

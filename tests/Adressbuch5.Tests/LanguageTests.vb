@@ -1,4 +1,4 @@
-' Job 16: the language switch, and the start in the language saved last.
+' The language switch, and the start in the language saved last.
 Public Class LanguageTests
 
     <Fact>

@@ -1,7 +1,7 @@
 Imports System.Drawing
 Imports System.Windows.Forms
 
-' Jobs 14, 15, 26, 27, 28 and 30: default settings, birthday reminder, sound, quick access
+' Default settings, birthday reminder, sound, quick access
 ' toolbar, exit, status bar and hover.
 Public Class ViewTests
 
