@@ -104,7 +104,6 @@ Partial Public Class Adressbuch5
 
     Private Sub SchriftfarbeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SchriftfarbeToolStripMenuItem.Click
         On Error Resume Next
-        Dim colorDialog As New ColorDialog()
         ' The result of the dialog is not checked. Cancel leaves ColorDialog1.Color as it was, so
         ' the last picked colour is applied again.
         ColorDialog1.ShowDialog()
@@ -170,9 +169,6 @@ Partial Public Class Adressbuch5
         ' Page coordinates default to hundredths of an inch, so 775 puts the page break about 7.75
         ' inches down. Each grid pixel width is printed as the same number of hundredths.
         Dim Zeilenlände As Integer = 775
-        Dim Schrifta As String = ToolStripComboBox1.SelectedItem.text 'Arial
-        Dim Schriftg As Integer = 12
-        Dim was As New Font(Schrifta, 12, FontStyle.Bold)
         Dim vom As New Font(DataGridView1.ColumnHeadersDefaultCellStyle.Font, FontStyle.Bold)
         Dim oh As New Font(DataGridView1.ColumnHeadersDefaultCellStyle.Font, FontStyle.Regular)
        
@@ -271,7 +267,6 @@ Partial Public Class Adressbuch5
             ' False overwrites any existing file. Encoding.Default writes in the system ANSI code
             ' page, not UTF-8.
             Writer = New StreamWriter(Filename, False, Encoding.Default)
-            Dim ZweiteZeile = If(DataGridView1.Rows.Count > 1, DataGridView1.Rows(1).Cells(0), Nothing)
             ' Each header and each row ends with a trailing semicolon, for example
             ' "Name;Straße;...;Sonstiges;".
             Writer.Write(Column1.HeaderText & ";")
@@ -355,13 +350,8 @@ Partial Public Class Adressbuch5
 
             ' Colours are stored as ARGB integers. For example, opaque black is stored as
             ' -16777216.
-            Dim farbe = CType(DataGridView1.ForeColor, Color)
-            Dim farbe1 As Integer = farbe.ToArgb
-            My.Settings.farbe = farbe1
-
-            Dim farbe2 = CType(DataGridView1.ColumnHeadersDefaultCellStyle.BackColor, Color)
-            Dim farbe3 As Integer = farbe2.ToArgb
-            My.Settings.hintergrund = farbe3
+            My.Settings.farbe = DataGridView1.ForeColor.ToArgb
+            My.Settings.hintergrund = DataGridView1.ColumnHeadersDefaultCellStyle.BackColor.ToArgb
 
             ' Button 15 on stores erinnerung as "ein".
             If RibbonButton15.Checked = True Then
@@ -374,10 +364,6 @@ Partial Public Class Adressbuch5
                 My.Settings.ton = "aus"
             Else : My.Settings.ton = "ein"
             End If
-            ' This stores the same item as the schrift value a few lines above.
-            Dim Beschriftung As New RibbonLabel
-            Beschriftung.Text = CStr(ToolStripComboBox1.SelectedItem)
-            My.Settings.schrift = Beschriftung.Text
 
             My.Settings.Save()
             Rückgabe = True
@@ -396,7 +382,6 @@ Partial Public Class Adressbuch5
             ' Writes next to the chosen file, with "2" added to the name: "liste.txt" becomes
             ' "liste.txt2". Only the first eight headers are written, each followed by " ;".
             Writer = New StreamWriter(SaveFileDialog1.FileName & "2", False, Encoding.Default)
-            Dim ZweiteZeile = If(DataGridView1.Rows.Count > 1, DataGridView1.Rows(1).Cells(0), Nothing)
             Writer.Write(Column1.HeaderText & " ;")
             Writer.Write(Column2.HeaderText & " ;")
             Writer.Write(Column3.HeaderText & " ;")

@@ -125,12 +125,6 @@ Partial Public Class Adressbuch5
             TelefonArbeit = Kontakte.Kontakt_LesenUndAndern("TelefonArbeit", "", Kontaktverweis, "Lesen").ToString
             Dim TelefonPrivat As String
             TelefonPrivat = Kontakte.Kontakt_LesenUndAndern("TelefonPrivat", "", Kontaktverweis, "Lesen").ToString
-            Dim Telefaxverweis As String
-            Telefaxverweis = Kontakte.Kontakt_LesenUndAndern("TelefonArbeit", "", Kontaktverweis, "Lesen").ToString
-            Dim Vorname As String
-            Vorname = Kontakte.Kontakt_LesenUndAndern("Vorname", "", Kontaktverweis, "Lesen").ToString
-            Dim Nachname As String
-            Nachname = Kontakte.Kontakt_LesenUndAndern("Nachname", "", Kontaktverweis, "Lesen").ToString
             Dim StrassePriv As String
             StrassePriv = Kontakte.Kontakt_LesenUndAndern("StrassePriv", "", Kontaktverweis, "Lesen").ToString
             Dim OrtPriv As String
@@ -187,11 +181,7 @@ Partial Public Class Adressbuch5
         OpenFileDialog1.Title = "Import Outlook Contacts"
 
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            Dim dateiverzeichnis As String
-            Dim nurDateiname As String
             dateiname = OpenFileDialog1.FileName
-            dateiverzeichnis = Path.GetDirectoryName(dateiname)
-            nurDateiname = Path.GetFileName(dateiname)
             ' Clearing the columns lets the grid build its columns from dt when DataSource is set.
             DataGridView1.Columns.Clear()
 

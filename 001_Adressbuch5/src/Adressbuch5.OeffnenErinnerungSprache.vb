@@ -15,7 +15,6 @@ Partial Public Class Adressbuch5
                 DataGridView1.Rows.Clear()
                 NeuToolStripMenuItem_Click(sender, e)
                 If System.IO.File.Exists(MyOpenFileDialog.FileName) = True Then
-                    Dim MyText As System.IO.StreamReader
                     Dim FileName As String = MyOpenFileDialog.FileName
                     Dim sAbsolutePath As String
                     sAbsolutePath = Path.GetFullPath(MyOpenFileDialog.FileName)
@@ -171,7 +170,6 @@ Partial Public Class Adressbuch5
 
     Private Sub HintergrunfarbeToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HintergrunfarbeToolStripMenuItem.Click
         On Error Resume Next
-        Dim MyDialog As New ColorDialog
         ColorDialog1.ShowDialog()
         ' Changes the header background color to the color specified
         DataGridView1.ColumnHeadersDefaultCellStyle.BackColor = ColorDialog1.Color
@@ -262,7 +260,6 @@ exit2:
         For zeile = 0 To DataGridView1.RowCount - 1
 
             Dim datum As Date
-            Dim datum1 = DateValue(Now)
             ' Converting today's date to text and back drops the time of day, so DateDiff counts
             ' whole calendar days. The conversion follows the current culture's date format.
             datum = Microsoft.VisualBasic.Left(DateValue(Now), 10)

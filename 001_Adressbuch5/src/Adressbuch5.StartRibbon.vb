@@ -26,14 +26,11 @@ On Error Resume Next
         ' and the program starts with a new, empty address book.
         dateiname = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Mellezo\Adressbuch", "Dateiname", Nothing)
         If File.Exists(dateiname) Then
-            Dim dateipfad As String
-            dateipfad = dateiname
-
             ' The status bar shows the full path of the file that was loaded.
             ToolStripStatusLabel1.Text = Path.GetFullPath(dateiname)
             ' Text is read in the system ANSI code page and split only on CR+LF. A file that uses
             ' bare LF line ends is read as one single line.
-            Dim arr() As String = Split(My.Computer.FileSystem.ReadAllText(dateipfad, System.Text.Encoding.Default), vbNewLine)
+            Dim arr() As String = Split(My.Computer.FileSystem.ReadAllText(dateiname, System.Text.Encoding.Default), vbNewLine)
             With DataGridView1
                 For Each z In arr
                     ' Fields are not quoted or escaped, so a semicolon inside a value starts a new
@@ -131,8 +128,6 @@ On Error Resume Next
             End If
             Dim schriftName As String
             Dim fontSize As Integer
-            Dim ForeColor As System.Drawing.Color
-            Dim BackColor As System.Drawing.Color
             schriftName = My.MySettings.Default.schrift
             ' A non-numeric value fails this conversion and is skipped, so fontSize stays 0. New
             ' Font then rejects size 0, and the grid keeps its current font.
@@ -147,11 +142,8 @@ On Error Resume Next
             End With
 
 
-            Dim lbl_ribbon_font As New RibbonLabel
-            lbl_ribbon_font.Text = schriftName
             '-----------------------------------------------------------------------------
-            ForeColor = Color.FromArgb(My.MySettings.Default.farbe)
-            DataGridView1.ForeColor = ForeColor
+            DataGridView1.ForeColor = Color.FromArgb(My.MySettings.Default.farbe)
             DataGridView1.ColumnHeadersDefaultCellStyle.BackColor = Color.FromArgb(My.MySettings.Default.hintergrund)
             '-------------------------------------------------------------
             If Not File.Exists(dateiname) Then
@@ -180,9 +172,9 @@ On Error Resume Next
             str = e.Result
 
             If str.Trim = My.Application.Info.Version.ToString Then
-                MsgBox("Deine Version ist aktuell. Es ist kein Update notwendig.", 0, "Aktuelle Version: " & My.Application.Info.Version.ToString)
+                MsgBox("Deine Version ist aktuell. Es ist kein Update notwendig.", MsgBoxStyle.OkOnly, "Aktuelle Version: " & My.Application.Info.Version.ToString)
             Else
-                MsgBox("Es ist ein Update verfügbar", 0, "Neuer Version: " & str)
+                MsgBox("Es ist ein Update verfügbar", MsgBoxStyle.OkOnly, "Neuer Version: " & str)
                 Update1.Show()
             End If
 
@@ -394,11 +386,6 @@ On Error Resume Next
         ' RibbonButton48.
         Ribbon1.QuickAcessToolbar.Visible = True
 
-
-        Dim lbl_ribbon_font As New RibbonLabel
-        lbl_ribbon_font.Text = "Arial"
-        Dim lbl_ribbon_font_size As New RibbonLabel
-        lbl_ribbon_font_size.Text = "10"
     End Sub
 
     Private Sub RibbonButton19_Click(sender As Object, e As EventArgs) Handles RibbonButton19.Click
@@ -461,10 +448,6 @@ On Error Resume Next
     Private Sub RibbonButton34_Click(sender As Object, e As EventArgs) Handles RibbonButton34.Click
         StandardeinstellungToolStripMenuItem_Click(sender, e)
         Ribbon1.QuickAcessToolbar.Visible = True
-        Dim lbl_ribbon_font As New RibbonLabel
-        lbl_ribbon_font.Text = "Arial"
-        Dim lbl_ribbon_font_size As New RibbonLabel
-        lbl_ribbon_font_size.Text = "10"
     End Sub
 
     Private Sub RibbonButton35_Click(sender As Object, e As EventArgs) Handles RibbonButton35.Click
@@ -546,9 +529,6 @@ On Error Resume Next
         With Me.DataGridView1.DefaultCellStyle
             .Font = FontDialog1.Font
         End With
-        Dim f, d As Font
-        f = FontDialog1.Font
-        d = FontDialog1.Font
 
     End Sub
 

@@ -187,19 +187,15 @@ Partial Public Class Adressbuch5
         Timer2.Enabled = False
         For Each fntfamily As FontFamily In FontFamily.Families
             ToolStripComboBox1.Items.Add(fntfamily.Name)
-            Dim lbl1 As New RibbonLabel() With {.Text = fntfamily.Name}
         Next
 
-        Dim lbl11 As New RibbonLabel() With {.Text = "Arial"}
         ' The SelectedIndexChanged handlers need both boxes filled. Setting the size below is what
         ' actually applies Arial to the grid.
         ToolStripComboBox1.SelectedItem = "Arial"
         ' This adds 8, 10, 12, 14, 16, 18 and 20, which is seven entries.
         For iSize As Integer = 8 To 20 Step 2
             ToolStripComboBox2.Items.Add(iSize)
-            Dim lbl2 As New RibbonLabel() With {.Text = iSize}
         Next
-        Dim lbl3 As New RibbonLabel() With {.Text = "12"}
         ' Index 2 is 12, so the grid starts in Arial 12 Regular.
         ToolStripComboBox2.SelectedIndex = 2
 
@@ -214,11 +210,6 @@ Partial Public Class Adressbuch5
         DataGridView1.Columns(8).Width = My.Settings.spalte8
         DataGridView1.Columns(9).Width = My.Settings.spalte9
 
-        Dim strFontType As String = "Arial"
-        Dim strFontSize As Integer = 12
-        Dim neuFont1 As Font = New Font(strFontType, strFontSize, FontStyle.Bold)
-        Dim Format1 As DataGridViewCellStyle
-        Format1 = DataGridView1.DefaultCellStyle
         Dim mysprache As String
         On Error Resume Next
         ' GetValue returns Nothing when the key or value is absent. That fails the comparison, so
@@ -236,7 +227,6 @@ Partial Public Class Adressbuch5
         End If
         ' The file load must come before the entry count at the end of this method.
         Datei_laden2(sender, e)
-        Dim ads = DataGridView1(0, 0).Value
 
         ' The settings hold the literal strings "ein" and "aus". Any other value leaves the button
         ' unchecked.
@@ -495,13 +485,9 @@ Partial Public Class Adressbuch5
         Format111 = Nothing
         ' Errors are skipped only from here on. The dialog and style steps above are not covered.
         On Error Resume Next
-        Dim FontName As Font = FontDialog1.Font
-        ToolStripComboBox1.Text = FontName.Name
-        Dim FontSize As Font = FontDialog1.Font
+        ToolStripComboBox1.Text = FontDialog1.Font.Name
         ' The point size can be fractional or outside the 8 to 20 list, for example 9.75.
-        ToolStripComboBox2.Text = FontSize.Size
-        Dim lbl1 As New RibbonLabel() With {.Text = FontName.Name}
-        Dim lbl3 As New RibbonLabel() With {.Text = FontSize.Size}
+        ToolStripComboBox2.Text = FontDialog1.Font.Size
     End Sub
 
 End Class

@@ -116,8 +116,6 @@ Public Class Detail
 
         PictureBox1.ImageLocation = OpenFileDialog1.FileName
         TextBox9.Text = PictureBox1.ImageLocation
-        Dim group As String = OpenFileDialog1.FileName
-        TextBox9.Text = group
 
     End Sub
 

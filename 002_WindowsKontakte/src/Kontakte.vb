@@ -133,8 +133,6 @@ Public Class Kontakte
             ErgAusleseRoutine = ""
             Return ErgAusleseRoutine
         End If
-        ErgAusleseRoutine = ErgAusleseRoutine
-
         Return ErgAusleseRoutine
 
     End Function
@@ -415,9 +413,8 @@ Public Class Kontakte
                     Parse2 = "</c:CreationDate>"
 
 
-                    ' 16 is the length of "<c:CreationDate>", so Stelle1 is the first character
-                    ' after the opening tag.
-                    Stelle1 = InStr(1, naechsterKontakt, Parse1) + 16
+                    ' Stelle1 is the first character after the opening tag.
+                    Stelle1 = InStr(1, naechsterKontakt, Parse1) + Len(Parse1)
                     Stelle2 = InStr(1, naechsterKontakt, Parse2)
 
 

@@ -261,10 +261,6 @@ Namespace Global.System.Windows.Forms
         End Sub
     End Class
 
-    Public Class RibbonLabel
-        Inherits RibbonItem
-    End Class
-
     Public Class RibbonSeparator
         Inherits RibbonItem
 
