@@ -53,8 +53,7 @@ Partial Public Class Adressbuch5
         On Error Resume Next
         Dim Schrifta = "Arial"
         Dim Schriftg As Integer = 12
-        Dim vom As New Font(Schrifta, Schriftg, FontStyle.Bold)
-        DataGridView1.Font = vom
+        DataGridView1.Font = New Font(Schrifta, Schriftg, FontStyle.Bold)
         DataGridView1.DefaultCellStyle.Font = New Font(Schrifta, Schriftg, FontStyle.Regular)
         ToolStripComboBox1.Text = "Arial"
         ToolStripComboBox2.Text = "12"
@@ -169,8 +168,8 @@ Partial Public Class Adressbuch5
         ' Page coordinates default to hundredths of an inch, so 775 puts the page break about 7.75
         ' inches down. Each grid pixel width is printed as the same number of hundredths.
         Dim Zeilenlände As Integer = 775
-        Dim vom As New Font(DataGridView1.ColumnHeadersDefaultCellStyle.Font, FontStyle.Bold)
-        Dim oh As New Font(DataGridView1.ColumnHeadersDefaultCellStyle.Font, FontStyle.Regular)
+        Dim Kopfschrift As New Font(DataGridView1.ColumnHeadersDefaultCellStyle.Font, FontStyle.Bold)
+        Dim Zeilenschrift As New Font(DataGridView1.ColumnHeadersDefaultCellStyle.Font, FontStyle.Regular)
        
         ' Static, so the row index carries over from one PrintPage call to the next; that is how a
         ' later page continues where the last one stopped. Preview and print share it. It goes
@@ -196,7 +195,7 @@ Partial Public Class Adressbuch5
                         Dim rec As New Rectangle(LinkenRand, OberenRand, Spaltebreite(I), DataGridView1.ColumnHeadersHeight)
                         e.Graphics.FillRectangle(Spaltenformat, rec)
                         e.Graphics.DrawRectangle(Pens.Black, rec)
-                        e.Graphics.DrawString(DataGridView1.Columns(I).HeaderText, vom, Brushes.Black, rec, sf)
+                        e.Graphics.DrawString(DataGridView1.Columns(I).HeaderText, Kopfschrift, Brushes.Black, rec, sf)
                         LinkenRand += Spaltebreite(I)
                     End If
                 Next
@@ -209,7 +208,7 @@ Partial Public Class Adressbuch5
                 If DataGridView1.Columns(I).Visible = True Then
                     Dim rec As New Rectangle(LinkenRand, OberenRand, Spaltebreite(I), DataGridView1.Rows(Zeile).Height)
                     e.Graphics.DrawRectangle(Pens.Black, rec)
-                    e.Graphics.DrawString(DataGridView1.Rows(Zeile).Cells(I).Value.ToString, oh, Brushes.Black, rec, sf)
+                    e.Graphics.DrawString(DataGridView1.Rows(Zeile).Cells(I).Value.ToString, Zeilenschrift, Brushes.Black, rec, sf)
                     LinkenRand += Spaltebreite(I)
                 End If
             Next
@@ -425,8 +424,7 @@ Partial Public Class Adressbuch5
         'Schrift
         Dim Schrifta = "Arial"
         Dim Schriftg As Integer = 12
-        Dim vom As New Font(Schrifta, Schriftg, FontStyle.Bold)
-        DataGridView1.Font = vom
+        DataGridView1.Font = New Font(Schrifta, Schriftg, FontStyle.Bold)
         DataGridView1.DefaultCellStyle.Font = New Font(Schrifta, Schriftg, FontStyle.Regular)
         ToolStripComboBox1.Text = "Arial"
         ToolStripComboBox2.Text = "12"

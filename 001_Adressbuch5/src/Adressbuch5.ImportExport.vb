@@ -74,21 +74,21 @@ Partial Public Class Adressbuch5
 
     Private Sub WindowsKontakteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles WindowsKontakteToolStripMenuItem.Click
         On Error Resume Next
-        Dim dummy As Object
+        Dim antwort As Object
         Dim Benutzername As String
 
         Select Case langu
 
             Case "englisch"
-                dummy = MsgBox("Import Windows contacts now...", MsgBoxStyle.OkCancel, "Import Windows contacts")
+                antwort = MsgBox("Import Windows contacts now...", MsgBoxStyle.OkCancel, "Import Windows contacts")
                 ' Only Cancel stops the import; OK continues.
-                If dummy = vbCancel Then
+                If antwort = vbCancel Then
                     Exit Sub
                 End If
             Case Else
-                dummy = MsgBox("Es werden nun die Kontakte aus Windows importiert...", MsgBoxStyle.OkCancel, "Import aus Windows")
+                antwort = MsgBox("Es werden nun die Kontakte aus Windows importiert...", MsgBoxStyle.OkCancel, "Import aus Windows")
 
-                If dummy = vbCancel Then
+                If antwort = vbCancel Then
                     Exit Sub
                 End If
 
@@ -302,7 +302,7 @@ Fehler:
     End Sub
 
 
-    Private Sub Form1_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Adressbuch5_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         On Error Resume Next
         Select Case langu
 
@@ -549,15 +549,15 @@ Fehler:
         On Error Resume Next
 
         Dim Spaltenname As Object
-        Dim dummy As Object
+        Dim antwort As Object
         Spaltenname = DataGridView1.Columns(DataGridView1.CurrentCell.ColumnIndex).HeaderText
         Select Case langu
             Case "englisch"
-                dummy = MsgBox("Are you sure you want to delete column: " & Spaltenname & " ?", vbYesNo + vbQuestion, "Delete")
+                antwort = MsgBox("Are you sure you want to delete column: " & Spaltenname & " ?", vbYesNo + vbQuestion, "Delete")
             Case Else
-                dummy = MsgBox("Spalte " & Spaltenname & " wirklich löschen?", vbYesNo + vbQuestion, "Löschen")
+                antwort = MsgBox("Spalte " & Spaltenname & " wirklich löschen?", vbYesNo + vbQuestion, "Löschen")
         End Select
-        If dummy = vbYes Then
+        If antwort = vbYes Then
             ' Deleting only hides the column. Its cells stay in the rows, and SaveGridDataInFile
             ' still writes them, since it takes every column.
             DataGridView1.Columns(DataGridView1.CurrentCell.ColumnIndex).Visible = False
@@ -579,15 +579,15 @@ Fehler:
         On Error Resume Next
 
         Dim Spaltenname As Object
-        Dim dummy As Object
+        Dim antwort As Object
         Spaltenname = DataGridView1.Columns(DataGridView1.CurrentCell.ColumnIndex).HeaderText
         Select Case langu
             Case "englisch"
-                dummy = MsgBox("Are you sure you want to delete column: " & Spaltenname & " ?", vbYesNo + vbQuestion, "Delete")
+                antwort = MsgBox("Are you sure you want to delete column: " & Spaltenname & " ?", vbYesNo + vbQuestion, "Delete")
             Case Else
-                dummy = MsgBox("Spalte " & Spaltenname & " wirklich löschen?", vbYesNo + vbQuestion, "Löschen")
+                antwort = MsgBox("Spalte " & Spaltenname & " wirklich löschen?", vbYesNo + vbQuestion, "Löschen")
         End Select
-        If dummy = vbYes Then
+        If antwort = vbYes Then
             DataGridView1.Columns(DataGridView1.CurrentCell.ColumnIndex).Visible = False
 
             If RibbonButton16.Checked = False Then

@@ -54,9 +54,9 @@ Partial Public Class Adressbuch5
         End Using
 
         'spaltenüberschriftenauslesen
-        header_Click(sender, e)
+        Überschriften_lesen(sender, e)
         ' Reminders run only when stored as "ein". They check the rows just loaded, after
-        ' header_Click has removed the header row.
+        ' Überschriften_lesen has removed the header row.
         If My.Settings.erinnerung = "ein" Then
             RibbonButton15.Checked = True
             erinnerung(sender, e)
@@ -90,8 +90,8 @@ Partial Public Class Adressbuch5
         Dim hintergrundfarbe As Color = Color.FromArgb(My.Settings.hintergrund)
         DataGridView1.ColumnHeadersDefaultCellStyle.BackColor = hintergrundfarbe
 
-        ' Applied after header_Click has read the headers, because header_Click reads headers only
-        ' for visible columns.
+        ' Applied after Überschriften_lesen has read the headers, because Überschriften_lesen reads
+        ' headers only for visible columns.
         If My.Settings.spalte0aus = True Then
             DataGridView1.Columns(0).Visible = False
         End If
@@ -267,7 +267,7 @@ exit2:
 
 
             ' Column 0 supplies the name shown in the reminder.
-            Dim datum3 = DataGridView1(0, zeile).Value
+            Dim kontaktname = DataGridView1(0, zeile).Value
 
             ' Days from today to the next birthday in column 5; the year of birth is left out.
             ' Example: a date two days from now in any year gives 2.
@@ -287,10 +287,10 @@ exit2:
                                 Case "englisch"
 
 
-                                    MsgBox(datum3 & " has birthday today!", MsgBoxStyle.Information, "Reminder")
+                                    MsgBox(kontaktname & " has birthday today!", MsgBoxStyle.Information, "Reminder")
                                 Case Else
 
-                                    MsgBox(datum3 & " hat heute Geburtstag!", MsgBoxStyle.Information, "Erinnerung")
+                                    MsgBox(kontaktname & " hat heute Geburtstag!", MsgBoxStyle.Information, "Erinnerung")
                             End Select
                         End If
                     Case 1
@@ -298,10 +298,10 @@ exit2:
                             Select Case langu
                                 Case "englisch"
 
-                                    MsgBox(datum3 & " has birthday tomorrow!", MsgBoxStyle.Information, "Reminder")
+                                    MsgBox(kontaktname & " has birthday tomorrow!", MsgBoxStyle.Information, "Reminder")
                                 Case Else
 
-                                    MsgBox(datum3 & " hat morgen Geburtstag!", MsgBoxStyle.Information, "Erinnerung")
+                                    MsgBox(kontaktname & " hat morgen Geburtstag!", MsgBoxStyle.Information, "Erinnerung")
                             End Select
                         End If
                     Case 2
@@ -311,10 +311,10 @@ exit2:
                             Select Case langu
                                 Case "englisch"
 
-                                    MsgBox(datum3 & " has birthday on day after tomorrow!", MsgBoxStyle.Information, "Reminder")
+                                    MsgBox(kontaktname & " has birthday on day after tomorrow!", MsgBoxStyle.Information, "Reminder")
                                 Case Else
 
-                                    MsgBox(datum3 & " hat übermorgen Geburtstag!", MsgBoxStyle.Information, "Erinnerung")
+                                    MsgBox(kontaktname & " hat übermorgen Geburtstag!", MsgBoxStyle.Information, "Erinnerung")
                             End Select
                         End If
                     Case Else
@@ -338,7 +338,7 @@ exit2:
     ''' that are visible at that moment get a new header; a column already hidden keeps its previous
     ''' text. Hidden-column settings are applied again afterwards.
     ''' </summary>
-    Private Sub header_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Überschriften_lesen(ByVal sender As Object, ByVal e As System.EventArgs)
         On Error Resume Next
         'überschriften werden am anfang vom grid die überschriften abgetrennt und nach 
         'das Array durchlaufen und die Spaltenüberschriften Array(0) auslesen und zuweisen

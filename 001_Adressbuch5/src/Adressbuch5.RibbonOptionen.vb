@@ -27,14 +27,14 @@ Partial Public Class Adressbuch5
     End Sub
 
     Private Sub RibbonCheckBox1_Click(sender As Object, e As EventArgs) Handles RibbonCheckBox1.Click
-        RibbonButton27_Click(sender, e) ' Child ein aus 
+        Ribbon_Deutsch(sender, e) ' Child ein aus 
         ' Both boxes act as one exclusive pair: the other box is cleared and this one is forced
         ' on, so clicking the box that is already checked leaves it checked.
         RibbonCheckBox2.Checked = False 'zweiten button uncheck
         RibbonCheckBox1.Checked = True 'ersten button check
     End Sub
     Private Sub RibbonCheckBox2_Click(sender As Object, e As EventArgs) Handles RibbonCheckBox2.Click
-        RibbonButton28_Click(sender, e) 'Child aus
+        Ribbon_Englisch(sender, e) 'Child aus
         RibbonCheckBox1.Checked = False 'ersten button uncheck
         RibbonCheckBox2.Checked = True 'zweiten butten check
     End Sub

@@ -55,7 +55,7 @@ On Error Resume Next
 On Error Resume Next
             NeuToolStripMenuItem_Click(sender, e)
         Else
-            header_Click(sender, e)
+            Überschriften_lesen(sender, e)
 
 
             '----------------einstellungen laden
@@ -302,7 +302,7 @@ On Error Resume Next
     ''' This sets the German ribbon labels after the menu handler has run. It must list the same
     ''' controls as the English version, or a switch leaves some labels in the other language.
     ''' </summary>
-    Private Sub RibbonButton27_Click(sender As Object, e As EventArgs)
+    Private Sub Ribbon_Deutsch(sender As Object, e As EventArgs)
         DeutschToolStripMenuItem_Click(sender, e)
         RibbonPanel1.Text = "Datei"
         RibbonPanel2.Text = "Adressen"
@@ -335,7 +335,7 @@ On Error Resume Next
     ''' <summary>
     ''' This is the English twin of the German label list and must cover the same controls.
     ''' </summary>
-    Private Sub RibbonButton28_Click(sender As Object, e As EventArgs)
+    Private Sub Ribbon_Englisch(sender As Object, e As EventArgs)
         EnglischToolStripMenuItem_Click(sender, e)
         RibbonPanel1.Text = "File"
         RibbonPanel2.Text = "Edit adress"

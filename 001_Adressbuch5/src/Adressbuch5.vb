@@ -166,7 +166,7 @@ Partial Public Class Adressbuch5
     ''' Handles Shown rather than Load, so it runs once after the window is first displayed.
     ''' Position, fonts and data are applied at that point.
     ''' </summary>
-    Private Sub Adressbuch5_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
+    Private Sub Adressbuch5_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
 
         ' Every failing step below is skipped and startup continues. This includes a missing
         ' setting, registry value or data file.

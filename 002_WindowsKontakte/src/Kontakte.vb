@@ -143,15 +143,15 @@ Public Class Kontakte
     ''' </summary>
     Private Shared Sub Schreiben_Zeilenweise(ByVal WasSchreiben$, ByVal WasWegNehmen$, ByVal Parse0$, ByVal Parse1$, ByVal KontaktKarte$)
 
-        Dim StreamReader As String()
+        Dim Zeilen As String()
         Dim Zeile As String
         ' The whole file must be in memory before the writer opens, because New StreamWriter(path)
         ' truncates the file at once.
-        StreamReader = File.ReadAllLines(KontaktKarte)
+        Zeilen = File.ReadAllLines(KontaktKarte)
         ' Each line is rewritten with WriteLine, so line endings become Environment.NewLine and
         ' the file ends with one. The text is written as UTF-8 whatever it was before.
         Dim StreamWriter As New StreamWriter(KontaktKarte)
-        For Each Zeile In StreamReader
+        For Each Zeile In Zeilen
 
             If Zeile.Contains(Parse0) = True AndAlso Zeile.Contains(Parse1) = True AndAlso WasWegNehmen <> "" Then
                 Zeile = Replace(Zeile, ">" & WasWegNehmen & "<", ">" & WasSchreiben & "<")
