@@ -1,5 +1,5 @@
 ' Stand-in for the Visual Basic PowerPacks line shapes, written from its callers
-' (001_Adressbuch5/src/Detail.Designer.vb): a container control that holds line shapes and
+' (Adressbuch5/src/Detail.Designer.vb): a container control that holds line shapes and
 ' draws them. Only what those callers use is here.
 Namespace Microsoft.VisualBasic.PowerPacks
 

@@ -124,7 +124,7 @@ Public Class ViewTests
             "xdotool mousemove --window $(xdotool search --sync --onlyvisible --name '^Yes$') 5 5 click 1; wait $p"
         Dim start As New ProcessStartInfo("timeout", "60 xvfb-run -a sh -c """ & skript & """") With {
             .UseShellExecute = False,
-            .WorkingDirectory = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../001_Adressbuch5/src/bin/Debug/net48")}
+            .WorkingDirectory = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../Adressbuch5/src/bin/Debug/net48")}
         start.EnvironmentVariables("HOME") = h
         Dim p = Process.Start(start)
         p.WaitForExit()
